@@ -221,7 +221,7 @@ Public Class frmFunctionEditor
             MakeKopf = MakeKopf & vbCrLf & "Dim strProcName As String" & vbCrLf
             ' The emitted code declares strProcName and sets it to the quoted name. The MsgBox
             ' text from MakeErrorFuss reads that variable.
-            MakeKopf = MakeKopf & "strProcName = " & Chr$(34) & p_ProcName & Chr$(34) & vbCrLf
+            MakeKopf = MakeKopf & "strProcName = " & Chr(34) & p_ProcName & Chr(34) & vbCrLf
         Else
             ' Normal
             MakeKopf = MakeKopf & vbCrLf
@@ -243,7 +243,7 @@ Public Class frmFunctionEditor
 
             MakeKopf = MakeKopf & "' **************** Created by DORVAFEN Tools 2010 ****************" & vbCrLf
             MakeKopf = MakeKopf & vbCrLf & "Dim strProcName As String" & vbCrLf
-            MakeKopf = MakeKopf & "strProcName = " & Chr$(34) & p_ProcName & Chr$(34) & vbCrLf
+            MakeKopf = MakeKopf & "strProcName = " & Chr(34) & p_ProcName & Chr(34) & vbCrLf
         End If
 
     End Function
@@ -278,11 +278,11 @@ Public Class frmFunctionEditor
         MakeErrorFuss = MakeErrorFuss & "        Case Else" & vbCrLf
         ' The generated MsgBox call spans several lines. Every line but the last must end in " & _
         ' " or " _ " so the emitted code stays one statement.
-        MakeErrorFuss = MakeErrorFuss & "            MsgBox " & Chr$(34) & My.Resources.Texte.FunctionErrCaption & Chr$(34) & " & vbCrLf & vbCrLf & _ " & vbCrLf
-        MakeErrorFuss = MakeErrorFuss & "            " & Chr$(34) & "In Function:" & Chr$(34) & " & vbTab & strProcName  & vbCrLf & _ " & vbCrLf
-        MakeErrorFuss = MakeErrorFuss & "            " & Chr$(34) & My.Resources.Texte.FuctionErrNumber & Chr$(34) & " & vbTab & Err.Number & vbCrLf & _ " & vbCrLf
-        MakeErrorFuss = MakeErrorFuss & "            " & Chr$(34) & My.Resources.Texte.FunctionErrDescription & Chr$(34) & " & vbTab & Err.Description,vbCritical, _ " & vbCrLf
-        MakeErrorFuss = MakeErrorFuss & "            " & Chr$(34) & My.Resources.Texte.FunctionErrIn & Chr$(34) & " & Chr$(34) & strProcName & Chr$(34)" & vbCrLf
+        MakeErrorFuss = MakeErrorFuss & "            MsgBox " & Chr(34) & My.Resources.Texte.FunctionErrCaption & Chr(34) & " & vbCrLf & vbCrLf & _ " & vbCrLf
+        MakeErrorFuss = MakeErrorFuss & "            " & Chr(34) & "In Function:" & Chr(34) & " & vbTab & strProcName  & vbCrLf & _ " & vbCrLf
+        MakeErrorFuss = MakeErrorFuss & "            " & Chr(34) & My.Resources.Texte.FuctionErrNumber & Chr(34) & " & vbTab & Err.Number & vbCrLf & _ " & vbCrLf
+        MakeErrorFuss = MakeErrorFuss & "            " & Chr(34) & My.Resources.Texte.FunctionErrDescription & Chr(34) & " & vbTab & Err.Description,vbCritical, _ " & vbCrLf
+        MakeErrorFuss = MakeErrorFuss & "            " & Chr(34) & My.Resources.Texte.FunctionErrIn & Chr(34) & " & Chr(34) & strProcName & Chr(34)" & vbCrLf
 
         MakeErrorFuss = MakeErrorFuss & "            Resume " & p_ProcName & "_Exit" & vbCrLf
 

@@ -57,8 +57,8 @@ Partial Public Class frmOptions
         If Not isTextOK(strOLD_UseReplacement) Then
             chkUseReplacement.Checked = False
             grpReplacements.Visible = False
-            opJPoetzel.Checked = False
-            opTBest.Checked = False
+            opJSelrolia.Checked = False
+            opJalriTia.Checked = False
         Else
             If strOLD_UseReplacement = "1" Then
                 chkUseReplacement.Checked = True
@@ -67,19 +67,19 @@ Partial Public Class frmOptions
                 ' the group stays as set above.
                 If Not isTextOK(strOLD_UseJP) And Not isTextOK(strOLD_UseTB) Then
                     chkUseReplacement.Checked = False
-                    opJPoetzel.Checked = False
-                    opTBest.Checked = False
+                    opJSelrolia.Checked = False
+                    opJalriTia.Checked = False
                 ElseIf Not isTextOK(strOLD_UseJP) Then
-                    opJPoetzel.Checked = False
-                    opTBest.Checked = True
+                    opJSelrolia.Checked = False
+                    opJalriTia.Checked = True
                 Else
                     ' Any stored value other than "1" selects TB.
                     If strOLD_UseJP = "1" Then
-                        opJPoetzel.Checked = True
-                        opTBest.Checked = False
+                        opJSelrolia.Checked = True
+                        opJalriTia.Checked = False
                     Else
-                        opTBest.Checked = True
-                        opJPoetzel.Checked = False
+                        opJalriTia.Checked = True
+                        opJSelrolia.Checked = False
                     End If
                 End If
             Else
@@ -267,7 +267,7 @@ Partial Public Class frmOptions
         ' Domain assist Options
         If chkUseReplacement.Checked = True Then
             SaveDAOptions("1", OptionsDomainAssi.UseReplacement)
-            If opJPoetzel.Checked Then
+            If opJSelrolia.Checked Then
                 SaveDAOptions("1", OptionsDomainAssi.UseJP)
                 SaveDAOptions("0", OptionsDomainAssi.UseTB)
             Else
@@ -383,7 +383,7 @@ Partial Public Class frmOptions
 
     ''' <summary>
     ''' Builds the modifier mask by OR-ing the SpecialKeys flags, so Alt plus Ctrl gives
-    ''' SpecialKeys.Alt Or SpecialKeys.Ctrl. The old hotkey for the id is released before the new
+    ''' SpecialKeys.MOD_ALT Or SpecialKeys.MOD_CONTROL. The old hotkey for the id is released before the new
     ''' one is registered. Errors from either call are ignored, so a failed release still lets
     ''' registration run, and a failed registration leaves the slot with no shortcut and no message.
     ''' </summary>
@@ -391,10 +391,10 @@ Partial Public Class frmOptions
 
         Dim Mods As Integer = 0
 
-        If iAlt Then Mods = Mods Or frmDORVAFENStart.SpecialKeys.Alt
-        If iCtrl Then Mods = Mods Or frmDORVAFENStart.SpecialKeys.Ctrl
-        If iShift Then Mods = Mods Or frmDORVAFENStart.SpecialKeys.Shift
-        If iWin Then Mods = Mods Or frmDORVAFENStart.SpecialKeys.Win
+        If iAlt Then Mods = Mods Or frmDORVAFENStart.SpecialKeys.MOD_ALT
+        If iCtrl Then Mods = Mods Or frmDORVAFENStart.SpecialKeys.MOD_CONTROL
+        If iShift Then Mods = Mods Or frmDORVAFENStart.SpecialKeys.MOD_SHIFT
+        If iWin Then Mods = Mods Or frmDORVAFENStart.SpecialKeys.MOD_WIN
 
         Try
             frmStart.UnRegMyHotKey(iMYKEYID)

@@ -1699,4 +1699,78 @@ Partial Class frmOptions
 
     End Sub
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private SaveBackColor As System.Drawing.Color
+    Private SaveFirstChangeLanguage As String
+    Private strOLD_FixedText As String
+    Private strOLD_GlobalVariable As String
+    Private strOLD_OwnFunctionname As String
+    Private strOLD_UseDoUntil As String
+    Private strOLD_UseDoWhile As String
+    Private strOLD_UseFixedTitel As String
+    Private strOLD_UseGlobalVaraiable As String
+    Private strOLD_UseOwnFunctionname As String
+    Private strOLD_UseReplacement As String
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btnApply As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnInfo As System.Windows.Forms.Button
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents cbo1 As MTGCComboBox
+    Friend WithEvents cbo2 As MTGCComboBox
+    Friend WithEvents cbo3 As MTGCComboBox
+    Friend WithEvents chkDoUntil As System.Windows.Forms.RadioButton
+    Friend WithEvents chkDoWhile As System.Windows.Forms.RadioButton
+    Friend WithEvents chkFixedTitel As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUseVariable As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbPrgLanguage As MTGCComboBox
+    Friend WithEvents grpShortcuts As System.Windows.Forms.GroupBox
+    Friend WithEvents opJalriTia As System.Windows.Forms.RadioButton
+    Friend WithEvents pan1 As System.Windows.Forms.Panel
+    Friend WithEvents pan2 As System.Windows.Forms.Panel
+    Friend WithEvents pan3 As System.Windows.Forms.Panel
+    Friend WithEvents pan4 As System.Windows.Forms.Panel
+    Friend WithEvents pan5 As System.Windows.Forms.Panel
+    Friend WithEvents pan6 As System.Windows.Forms.Panel
+    Friend WithEvents tglBtn1 As System.Windows.Forms.CheckBox
+    Friend WithEvents tglBtn2 As System.Windows.Forms.CheckBox
+    Friend WithEvents tglBtn3 As System.Windows.Forms.CheckBox
+    Friend WithEvents tglBtn4 As System.Windows.Forms.CheckBox
+    Friend WithEvents tglBtn5 As System.Windows.Forms.CheckBox
+    Friend WithEvents tglBtn6 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFixedTitel As System.Windows.Forms.TextBox
+    Friend WithEvents txtVariable As System.Windows.Forms.TextBox
 End Class

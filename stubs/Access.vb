@@ -1,0 +1,120 @@
+' Stand-in for Access's object model (Microsoft.Office.Interop.Access): the application with a
+' database file open, its VBA editor, its tables and saved queries, its ADO connection and Eval
+' of domain functions, all over the file as SQLite (AccessSql). GetObject finds the application
+' that has a file open, as GetObject(path) does for a running Access.
+Namespace Microsoft.Office.Interop.Access
+    Public Enum AcSysCmdAction
+        acSysCmdAccessVer = 7
+    End Enum
+
+    Public Class Application
+        Private Shared ReadOnly Running As New List(Of Application)
+
+        Public ReadOnly Property VBE As Microsoft.Vbe.Interop.VBE
+        Public ReadOnly Property FileName As String
+        Public Property Version As String = "14.0"
+
+        ''' <summary>Access with the file open in its VBA editor.</summary>
+        Public Sub New(ByVal fileName As String, ByVal vbe As Microsoft.Vbe.Interop.VBE)
+            Me.FileName = fileName
+            Me.VBE = vbe
+            Running.Add(Me)
+        End Sub
+
+        ''' <summary>The running Access that has the file open, or Nothing.</summary>
+        Public Shared Function FromFile(ByVal fileName As String) As Application
+            Return Running.LastOrDefault(Function(a) String.Equals(IO.Path.GetFullPath(a.FileName), IO.Path.GetFullPath(fileName), StringComparison.OrdinalIgnoreCase))
+        End Function
+
+        Public Sub Quit()
+            Running.Remove(Me)
+        End Sub
+
+        Public Function SysCmd(ByVal Action As AcSysCmdAction, Optional ByVal Argument2 As Object = Nothing, Optional ByVal Argument3 As Object = Nothing) As Object
+            If Action = AcSysCmdAction.acSysCmdAccessVer Then Return Version
+            Return Nothing
+        End Function
+
+        Public Function CurrentDb() As Dao.Database
+            Return New Dao.DBEngine().OpenDatabase(FileName)
+        End Function
+
+        Public ReadOnly Property CurrentData As CurrentData
+            Get
+                Return New CurrentData(FileName)
+            End Get
+        End Property
+
+        Public ReadOnly Property CurrentProject As CurrentProject
+            Get
+                Return New CurrentProject(FileName)
+            End Get
+        End Property
+
+        Public Function Eval(ByVal StringExpr As String) As Object
+            Throw New NotSupportedException(StringExpr)
+        End Function
+    End Class
+
+    Public Class AccessObject
+        Public Property Name As String
+    End Class
+
+    Public Class CurrentData
+        Private ReadOnly mFileName As String
+
+        Friend Sub New(ByVal fileName As String)
+            mFileName = fileName
+        End Sub
+
+        Private Function Objects(ByVal type As String) As List(Of AccessObject)
+            Using connection = AccessSql.Open(mFileName)
+                Return AccessSql.Names(connection, type).Select(Function(n) New AccessObject With {.Name = n}).ToList()
+            End Using
+        End Function
+
+        Public ReadOnly Property AllTables As IEnumerable
+            Get
+                Return Objects("table")
+            End Get
+        End Property
+
+        Public ReadOnly Property AllQueries As IEnumerable
+            Get
+                Return Objects("view")
+            End Get
+        End Property
+
+        ''' <summary>Views belong to SQL Server projects; a file database has none.</summary>
+        Public ReadOnly Property AllViews As IEnumerable
+            Get
+                Throw New InvalidOperationException("AllViews is available in Access projects (SQL Server) only.")
+            End Get
+        End Property
+    End Class
+
+    Public Class CurrentProject
+        Private ReadOnly mFileName As String
+
+        Friend Sub New(ByVal fileName As String)
+            mFileName = fileName
+        End Sub
+
+        Public ReadOnly Property Connection As ADODB.Connection
+            Get
+                Dim c As New ADODB.Connection
+                c.Open("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & mFileName)
+                Return c
+            End Get
+        End Property
+    End Class
+End Namespace
+
+''' <summary>GetObject(path) of a file that a running Access has open returns that Access.</summary>
+Public Module GetObjectStandIn
+    Public Function GetObject(Optional ByVal PathName As String = Nothing, Optional ByVal [Class] As String = Nothing) As Object
+        Dim app As Microsoft.Office.Interop.Access.Application = Microsoft.Office.Interop.Access.Application.FromFile(PathName)
+        If app Is Nothing Then Throw New Exception("Cannot create ActiveX component.")
+        Return app
+    End Function
+End Module

@@ -1,0 +1,56 @@
+' Helpers of the tests: the add-in connected in the stand-in editor, its buttons, modal dialogs
+' driven while they are shown, and registry values put back after a test.
+Imports Microsoft.Vbe.Interop
+Imports Microsoft.Office.Core
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module AddIn
+    ''' <summary>The host opened on a new file of that name in a folder of its own, the add-in connected.</summary>
+    Public Function Start(ByVal fileName As String) As VBE
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "galriria-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Dim vbe As VBE = Host.Program.Open(IO.Path.Combine(folder, fileName))
+        Host.Program.Connect(vbe)
+        Return vbe
+    End Function
+
+    ''' <summary>The add-in's control with that tag, Nothing when it has none.</summary>
+    Public Function Button(ByVal vbe As VBE, ByVal tag As String) As CommandBarControl
+        For Each bar As CommandBar In vbe.CommandBars
+            Dim found As CommandBarControl = bar.FindControl(Tag:=tag)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>The captions of the add-in's menu.</summary>
+    Public Function MenuCaptions(ByVal vbe As VBE) As List(Of String)
+        Return vbe.CommandBars("DORVAFEN2010").Controls.Cast(Of CommandBarControl)().Select(Function(c) c.Caption).ToList()
+    End Function
+
+    ''' <summary>Runs act on the first form of type T once it is shown (a modal dialog included).</summary>
+    Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+        Dim handler As EventHandler = Nothing
+        handler = Sub(sender, e)
+                      Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                      If f Is Nothing Then Return
+                      RemoveHandler Application.Idle, handler
+                      act(f)
+                  End Sub
+        AddHandler Application.Idle, handler
+    End Sub
+
+    ''' <summary>Runs the test with a registry value set (Nothing deletes it), then puts back what was there.</summary>
+    Public Sub WithRegistryValue(ByVal keyPath As String, ByVal name As String, ByVal value As String, ByVal test As Action)
+        Dim key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(keyPath)
+        Dim old As Object = key.GetValue(name)
+        Try
+            If value Is Nothing Then key.DeleteValue(name, False) Else key.SetValue(name, value)
+            test()
+        Finally
+            If old Is Nothing Then key.DeleteValue(name, False) Else key.SetValue(name, old)
+            key.Close()
+        End Try
+    End Sub
+End Module

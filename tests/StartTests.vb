@@ -1,0 +1,37 @@
+' Job 1 and 15: the add-in's toolbar and menu in the Access and the Excel editor, in English and German.
+Public Class StartTests
+    Private ReadOnly AccessItems As String() = {"Code Container", "Add to Code Container", "MsgBox Assistant", "Query String Builder",
+        "Domain Function Assistant", "TaskDialog Assistant", "Procedure Assistant", "Recordset Assistant", "File and Folder Dialog Assistant",
+        "Font and Color Dialog Assistant", "Special Folders", "Clear Immediate window", "Options", "Info"}
+
+    <Fact>
+    Public Sub AccessGetsToolbarAndEveryMenuItem()
+        WithRegistryValue("Software\\DORVAFEN\\GalriRia\\Start", "Language", "0",
+            Sub()
+                Dim vbe = Start("demo.mdb")
+                Dim toolbar = vbe.CommandBars("DORVAFEN Tools 2010")
+                Assert.True(toolbar.Visible)
+                Assert.Equal({"Clear Immediate window", "Options"}, toolbar.Controls.Cast(Of Microsoft.Office.Core.CommandBarControl)().Select(Function(c) c.Caption))
+                Assert.Equal(AccessItems, MenuCaptions(vbe))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExcelMenuLacksTheAccessOnlyItems()
+        WithRegistryValue("Software\\DORVAFEN\\GalriRia\\Start", "Language", "0",
+            Sub()
+                Dim vbe = Start("demo.xlsm")
+                Assert.Equal(AccessItems.Except({"Query String Builder", "Domain Function Assistant", "TaskDialog Assistant"}), MenuCaptions(vbe))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LanguageOneGivesGermanCaptions()
+        WithRegistryValue("Software\\DORVAFEN\\GalriRia\\Start", "Language", "1",
+            Sub()
+                Dim vbe = Start("demo.mdb")
+                Assert.Contains("Optionen", MenuCaptions(vbe))
+                Assert.Contains("Direktfenster leeren", MenuCaptions(vbe))
+            End Sub)
+    End Sub
+End Class
