@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Partial Public Class frmOptions
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmOptions_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub frmOptions_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Read before setTglButton runs, so it holds tglBtn1's colour from before any page is
         ' selected.
@@ -220,7 +220,7 @@ Partial Public Class frmOptions
     ''' The variable title and the fixed title exclude each other. Either way the fixed title is
     ''' cleared, and unchecking also empties the variable.
     ''' </summary>
-    Private Sub chkUseVariable_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub chkUseVariable_Click(sender As System.Object, e As System.EventArgs) Handles chkUseVariable.Click
         If chkUseVariable.Checked Then
             txtFixedTitel.Visible = False
             txtFixedTitel.Text = ""
@@ -239,7 +239,7 @@ Partial Public Class frmOptions
     ''' This mirrors chkUseVariable_Click: checking shows the fixed title and drops the variable,
     ''' and unchecking clears both.
     ''' </summary>
-    Private Sub chkFixedTitel_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub chkFixedTitel_Click(sender As System.Object, e As System.EventArgs) Handles chkFixedTitel.Click
         If chkFixedTitel.Checked Then
             txtVariable.Text = ""
             txtVariable.Visible = False
@@ -254,13 +254,13 @@ Partial Public Class frmOptions
         End If
     End Sub
 
-    Private Sub btnInfo_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnInfo_Click(sender As System.Object, e As System.EventArgs) Handles btnInfo.Click
         Using frmHelp As New frmAbout
             frmHelp.ShowDialog()
         End Using
     End Sub
 
-    Private Sub btnApply_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnApply_Click(sender As System.Object, e As System.EventArgs) Handles btnApply.Click
         '*********************************************************************************************************
         ' Optionen aus dem Screen als Base values speichern
         '***********************************************************************************************************
@@ -376,7 +376,7 @@ Partial Public Class frmOptions
 
     End Sub
 
-    Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
         ' OK saves through the same path as Apply. The handler does not read sender or e.
         btnApply_Click(Nothing, Nothing)
     End Sub

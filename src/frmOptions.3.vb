@@ -477,7 +477,7 @@ Partial Public Class frmOptions
     ''' Unchecking empties txtFunctionName before hiding it, so the hidden box never keeps an old
     ''' name. Checking it again shows the box empty.
     ''' </summary>
-    Private Sub chkFunctionName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkFunctionName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFunctionName.Click
         If chkFunctionName.Checked = True Then
             txtFunctionName.Visible = True
         Else
@@ -486,7 +486,7 @@ Partial Public Class frmOptions
         End If
     End Sub
 
-    Private Sub chkUseReplacement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkUseReplacement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkUseReplacement.Click
         If chkUseReplacement.Checked = True Then
             grpReplacements.Visible = True
             ' opJSelrolia is checked when strOLD_UseJP passes isTextOK, and also when neither
@@ -512,7 +512,7 @@ Partial Public Class frmOptions
     ''' complete address or file name. If the start fails, the exception is ignored and the click
     ''' has no effect.
     ''' </summary>
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Dim temp As System.Diagnostics.Process
         Try
             temp = System.Diagnostics.Process.Start(LinkLabel1.Text)
@@ -524,7 +524,7 @@ Partial Public Class frmOptions
     ''' <summary>
     ''' This works like LinkLabel1: the visible text is the target, and a failed start is ignored.
     ''' </summary>
-    Private Sub LinkLabel2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Dim temp As System.Diagnostics.Process
         Try
             temp = System.Diagnostics.Process.Start(LinkLabel2.Text)
@@ -533,7 +533,7 @@ Partial Public Class frmOptions
         End Try
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         ' Only the first two letters of the UI culture tag are compared. "de-DE", "de-AT" and
         ' "de-CH" all open the German page, and every other culture, such as "en-US" or "fr-FR",
         ' opens the English one.

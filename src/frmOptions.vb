@@ -225,31 +225,27 @@ Partial Public Class frmOptions
         End Select
     End Sub
 
-    ''' <summary>
-    ''' Without a Handles clause, this runs only after AddHandler attaches it to the button's Click
-    ''' event.
-    ''' </summary>
-    Private Sub tglBtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglBtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglBtn1.Click
         setTglButton(1)
     End Sub
 
-    Private Sub tglBtn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglBtn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglBtn2.Click
         setTglButton(2)
     End Sub
 
-    Private Sub tglBtn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglBtn3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglBtn3.Click
         setTglButton(3)
     End Sub
 
-    Private Sub tglBtn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglBtn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglBtn4.Click
         setTglButton(4)
     End Sub
 
-    Private Sub tglBtn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglBtn5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglBtn5.Click
         setTglButton(5)
     End Sub
 
-    Private Sub tglBtn6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tglBtn6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tglBtn6.Click
         setTglButton(6)
     End Sub
 
