@@ -2,6 +2,8 @@
 ' database file open, its VBA editor, its tables and saved queries, its ADO connection and Eval
 ' of domain functions, all over the file as SQLite (AccessSql). GetObject finds the application
 ' that has a file open, as GetObject(path) does for a running Access.
+Imports System.Text.RegularExpressions
+
 Namespace Microsoft.Office.Interop.Access
     Public Enum AcSysCmdAction
         acSysCmdAccessVer = 7
@@ -51,8 +53,36 @@ Namespace Microsoft.Office.Interop.Access
             End Get
         End Property
 
+        ''' <summary>Evaluates a domain function, e.g. DSum ("[Amount]", "[Orders]", "[Qty] > 5"),
+        ''' over the file's rows; a result without rows is Null (Nothing).</summary>
         Public Function Eval(ByVal StringExpr As String) As Object
-            Throw New NotSupportedException(StringExpr)
+            Dim m As Match = Regex.Match(StringExpr, "^\s*(\w+)\s*\((.*)\)\s*$", RegexOptions.Singleline)
+            If Not m.Success Then Throw New ArgumentException("Eval takes a domain function here: " & StringExpr)
+            Dim args As List(Of String) = Regex.Matches(m.Groups(2).Value, """((?:[^""]|"""")*)""").Cast(Of Match)().Select(Function(a) a.Groups(1).Value.Replace("""""", """")).ToList()
+            If args.Count < 2 Then Throw New ArgumentException("A domain function takes an expression and a domain: " & StringExpr)
+            Dim name As String = m.Groups(1).Value.ToUpperInvariant()
+            Dim aggregates As New Dictionary(Of String, String) From {{"DSUM", "SUM"}, {"DAVG", "AVG"}, {"DMIN", "MIN"}, {"DMAX", "MAX"}, {"DCOUNT", "COUNT"}}
+            Dim sql As String = "SELECT " & If(aggregates.ContainsKey(name), aggregates(name) & "(" & args(0) & ")", args(0)) & " FROM " & args(1)
+            If args.Count > 2 AndAlso args(2).Trim() <> "" Then sql &= " WHERE " & args(2)
+            Dim values As List(Of Object)
+            Using connection = AccessSql.Open(FileName)
+                values = AccessSql.Query(connection, AccessSql.Translate(sql)).Rows.Select(Function(r) r(0)).Where(Function(v) Not IsDBNull(v)).ToList()
+            End Using
+            Select Case name
+                Case "DSUM", "DAVG", "DMIN", "DMAX", "DCOUNT", "DLOOKUP", "DFIRST"
+                    Return values.FirstOrDefault()
+                Case "DLAST"
+                    Return values.LastOrDefault()
+                Case "DVAR", "DVARP", "DSTDEV", "DSTDEVP"
+                    Dim sample As Integer = If(name.EndsWith("P"), 0, 1)
+                    If values.Count <= sample Then Return Nothing
+                    Dim numbers As List(Of Double) = values.Select(Function(v) CDbl(v)).ToList()
+                    Dim mean As Double = numbers.Average()
+                    Dim variance As Double = numbers.Sum(Function(x) (x - mean) ^ 2) / (numbers.Count - sample)
+                    Return If(name.StartsWith("DVAR"), variance, Math.Sqrt(variance))
+                Case Else
+                    Throw New ArgumentException("Unknown domain function: " & m.Groups(1).Value)
+            End Select
         End Function
     End Class
 
