@@ -6,12 +6,15 @@ Imports Microsoft.Office.Core
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Module AddIn
+    ''' <summary>The add-in that Start connected last.</summary>
+    Public Connected As GalriRia.DORVAFENTools2010Start
+
     ''' <summary>The host opened on a new file of that name in a folder of its own, the add-in connected.</summary>
     Public Function Start(ByVal fileName As String) As VBE
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "galriria-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         Dim vbe As VBE = Host.Program.Open(IO.Path.Combine(folder, fileName))
-        Host.Program.Connect(vbe)
+        Connected = Host.Program.Connect(vbe)
         Return vbe
     End Function
 

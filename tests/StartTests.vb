@@ -1,4 +1,5 @@
-' Job 1 and 15: the add-in's toolbar and menu in the Access and the Excel editor, in English and German.
+' Jobs 1 and 15: the add-in's toolbar and menu in the Access and the Excel editor, in English and
+' German, released on shutdown.
 Public Class StartTests
     Private ReadOnly AccessItems As String() = {"Code Container", "Add to Code Container", "MsgBox Assistant", "Query String Builder",
         "Domain Function Assistant", "TaskDialog Assistant", "Procedure Assistant", "Recordset Assistant", "File and Folder Dialog Assistant",
@@ -13,6 +14,10 @@ Public Class StartTests
                 Assert.True(toolbar.Visible)
                 Assert.Equal({"Clear Immediate window", "Options"}, toolbar.Controls.Cast(Of Microsoft.Office.Core.CommandBarControl)().Select(Function(c) c.Caption))
                 Assert.Equal(AccessItems, MenuCaptions(vbe))
+                Assert.NotNull(GalriRia.basGeneral.accessApplication)
+                Host.Program.Disconnect(Connected)
+                Assert.Null(GalriRia.basGeneral.accessApplication)
+                Assert.Null(GalriRia.basGeneral.CommandBarButtonInfo)
             End Sub)
     End Sub
 
