@@ -62,11 +62,13 @@ Friend Class AccessSql
         Return Query(connection, "SELECT name FROM sqlite_master WHERE type = @p0 AND name NOT LIKE 'sqlite\_%' ESCAPE '\' ORDER BY name", type).Rows.Select(Function(r) CStr(r(0))).ToList()
     End Function
 
-    ''' <summary>The SELECT statement of a saved query.</summary>
+    ''' <summary>The SELECT statement of a saved query, as Access keeps it: lines ending in CR LF,
+    ''' the last one in ";".</summary>
     Friend Shared Function ViewSql(ByVal connection As SqliteConnection, ByVal name As String) As String
         Dim rows = Query(connection, "SELECT sql FROM sqlite_master WHERE type = 'view' AND name = @p0", name).Rows
         If rows.Count = 0 Then Throw New ArgumentException("Item not found in this collection: " & name)
-        Return Regex.Replace(CStr(rows(0)(0)), "^\s*CREATE\s+VIEW\s+(""[^""]*""|\[[^\]]*\]|`[^`]*`|\S+)\s+AS\s+", "", RegexOptions.IgnoreCase)
+        Dim sql As String = Regex.Replace(CStr(rows(0)(0)), "^\s*CREATE\s+VIEW\s+(""[^""]*""|\[[^\]]*\]|`[^`]*`|\S+)\s+AS\s+", "", RegexOptions.IgnoreCase)
+        Return Regex.Replace(sql.TrimEnd().TrimEnd(";"c), "\r?\n", vbCrLf) & ";" & vbCrLf
     End Function
 
     ''' <summary>The table a SELECT reads from (the first name after FROM).</summary>
