@@ -52,6 +52,8 @@ Public Module AddIn
             If value Is Nothing Then key.DeleteValue(name, False) Else key.SetValue(name, value)
             test()
         Finally
+            ' Mono's registry drops this handle once the code under test closes a writable key of the same path.
+            key.Close() : key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(keyPath)
             If old Is Nothing Then key.DeleteValue(name, False) Else key.SetValue(name, old)
             key.Close()
         End Try
