@@ -58,4 +58,33 @@ Public Module AddIn
             key.Close()
         End Try
     End Sub
+
+    ''' <summary>The values of a registry key.</summary>
+    Public Function RegistryValues(ByVal keyPath As String) As Dictionary(Of String, Object)
+        Using key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(keyPath)
+            Return key.GetValueNames().ToDictionary(Function(n) n, Function(n) key.GetValue(n))
+        End Using
+    End Function
+
+    ''' <summary>Runs the test, then puts the key's values back as they were.</summary>
+    Public Sub WithRegistryKept(ByVal keyPath As String, ByVal test As Action)
+        Dim saved = RegistryValues(keyPath)
+        Try
+            test()
+        Finally
+            Using key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(keyPath)
+                For Each name In key.GetValueNames().Except(saved.Keys)
+                    key.DeleteValue(name)
+                Next
+                For Each value In saved
+                    key.SetValue(value.Key, value.Value)
+                Next
+            End Using
+        End Try
+    End Sub
+
+    ''' <summary>Clicks a control as the user does: a check box toggles, then its Click handlers run.</summary>
+    Public Sub ClickOn(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
 End Module
