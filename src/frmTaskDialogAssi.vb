@@ -170,6 +170,8 @@ Public Class frmTaskDialogAssi
             If isTextOK(Me.txtMain2.Text) Then
                 ' Example: Main1 = Save? and Main2 = Sure gives "Save?" & vbCrLf & "Sure".
                 strMain = """" & strMain & """ & vbCrLf & """ & Replace(Me.txtMain2.Text, """", """""") & """"
+            Else
+                strMain = """" & strMain & """"
             End If
         Else
             If isTextOK(Me.txtMain2.Text) Then
@@ -184,6 +186,8 @@ Public Class frmTaskDialogAssi
             strContent = Replace(Me.txtContent1.Text, """", """""")
             If isTextOK(Me.txtContent2.Text) Then
                 strContent = """" & strContent & """ & vbCrLf & """ & Replace(Me.txtContent2.Text, """", """""") & """"
+            Else
+                strContent = """" & strContent & """"
             End If
         Else
             If isTextOK(Me.txtContent2.Text) Then
