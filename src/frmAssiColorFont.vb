@@ -237,8 +237,9 @@ Public Class frmAssiColorFont
 
         Dim strKommentar As String
         strKommentar = "' Created by DORVAFEN Tools 2010" & vbCrLf
-        ' Only the header comment is passed here. cmdCopy also carries DialogResult OK.
-        CopyCodeToClipBoard(strKommentar)
+        createAusgabe()
+        ' The same code as Insert. cmdCopy also carries DialogResult OK.
+        CopyCodeToClipBoard(strKommentar & strFDUebergabeString)
     End Sub
 
     ''' <summary>

@@ -568,6 +568,22 @@ Public Class frmAssiDomaene
     End Sub
 
     Private Sub btnInsert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsert.Click
+        Call InsertLine(MakroText())
+
+        ' 4) Bibliotheken einfügen:
+        If strOLD_UseReplacement = "0" Then ' Nothing should be done
+        Else
+            If strOLD_UseJP = "1" Then insertReplacementModule(ReplacementArt.JP)
+            If strOLD_UseTB = "1" Then insertReplacementModule(ReplacementArt.TB)
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' The code that Insert puts into the module and Copy onto the clipboard: the expression, with
+    ''' the replacement function's name when the options ask for one.
+    ''' </summary>
+    Private Function MakroText() As String
         ' 1) Get Options
         Call HoleOptionsValues()
 
@@ -584,11 +600,11 @@ Public Class frmAssiDomaene
                 ' This test must come before the four-character Select, because "DVarP" also
                 ' starts with "DVar".
                 If Strings.Left(strCodewortFertig, 5) = "DVarP" Then
-                    strCodewortFertig = "rst" & Mid(txtAusgabe.Text, 6)
+                    strCodewortFertig = "rstVarP" & Mid(txtAusgabe.Text, 6)
 
                 Else
                     Select Case Strings.Left(strCodewortFertig, 4)
-                        Case "DAvg", "DMax", "DMin", "Dsum", "DVar"
+                        Case "DAvg", "DMax", "DMin", "DSum", "DVar"
                             ' Mid from position 2 drops only the leading "D", so "DMax (" becomes
                             ' "rstMax (".
                             strCodewortFertig = "rst" & Mid(txtAusgabe.Text, 2)
@@ -636,16 +652,8 @@ Public Class frmAssiDomaene
         ' 3) Write the text string "strCodewortFertig" to the code window
         strMakroTexte = "' Created by DORVAFEN Tools 2010" & vbCrLf _
                         & "var = " & strCodewortFertig
-        Call InsertLine(strMakroTexte)
-
-        ' 4) Bibliotheken einfügen:
-        If strOLD_UseReplacement = "0" Then ' Nothing should be done
-        Else
-            If strOLD_UseJP = "1" Then insertReplacementModule(ReplacementArt.JP)
-            If strOLD_UseTB = "1" Then insertReplacementModule(ReplacementArt.TB)
-        End If
-
-    End Sub
+        Return strMakroTexte
+    End Function
 
     Private Sub btnInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInfo.Click
         'About-Box anzeigen:
@@ -665,9 +673,7 @@ Public Class frmAssiDomaene
     End Sub
 
     Private Sub cmdCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopy.Click
-        Dim tmpCommentLine As String
-        tmpCommentLine = "' Created by DORVAFEN Tools 2010" & vbCrLf
-        CopyCodeToClipBoard(tmpCommentLine)
+        CopyCodeToClipBoard(MakroText())
     End Sub
 
     Private Sub chkUseKriterium_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkUseKriterium.Click

@@ -1,18 +1,21 @@
-' Job 9: the font/colour dialog assistant in Excel inserts the font-dialog code and the class clsFontColorDialog2010.
+' Job 9: the font/colour dialog assistant in Excel copies and inserts the font-dialog code, and
+' inserts the class clsFontColorDialog2010.
 Public Class ColorFontAssiTests
     <Fact>
     Public Sub InsertPutsFontDialogCodeAndClass()
         Dim vbe = Start("demo.xlsm")
-        WhenShown(Of GalriRia.frmAssiColorFont)(
-            Sub(f)
-                f.opFont.Checked = True
-                f.btnNext.PerformClick()
-                f.chkFontBold.Checked = True
-                f.cboDefault.Text = "12"
-                f.btnNext.PerformClick()
-                f.btnInsert.PerformClick()
-            End Sub)
-        Button(vbe, "DORVAFENTools2010_FontColorWizard").Execute()
+        For Each action In {"Copy", "Insert"}
+            WhenShown(Of GalriRia.frmAssiColorFont)(
+                Sub(f)
+                    f.opFont.Checked = True
+                    f.btnNext.PerformClick()
+                    f.chkFontBold.Checked = True
+                    f.cboDefault.Text = "12"
+                    f.btnNext.PerformClick()
+                    If action = "Copy" Then f.cmdCopy.PerformClick() Else f.btnInsert.PerformClick()
+                End Sub)
+            Button(vbe, "DORVAFENTools2010_FontColorWizard").Execute()
+        Next
 
         Dim pane = vbe.ActiveCodePane.CodeModule
         Assert.Contains(String.Join(vbCrLf, {"' Created by DORVAFEN Tools 2010", "   Dim FontDlg As New clsFontColorDialog2010",
@@ -23,6 +26,8 @@ Public Class ColorFontAssiTests
             "       strFontName = .ShowFont", "       lngFontSize = .FontSize", "       lngFontColor = .FontColor", "       bolFontBold = .FontBold",
             "       bolFontItalic = .FontItalic", "       bolFontStrikeout = .FontStrikeOut", "       bolFontUnderline = .FontUnderline",
             "    End With", "End Sub"}), pane.Lines(1, pane.CountOfLines))
+        Assert.Contains("strFontName = .ShowFont", Clipboard.GetText())
+        Assert.Contains(Clipboard.GetText(), pane.Lines(1, pane.CountOfLines))
         Dim cls = vbe.ActiveVBProject.VBComponents.Item("clsFontColorDialog2010").CodeModule
         Assert.Equal(GalriRia.My.Resources.Resources.clsFontColorDialog2010WordExcel.Replace(vbCrLf, vbLf), cls.Lines(1, cls.CountOfLines).Replace(vbCrLf, vbLf))
     End Sub
