@@ -8,9 +8,15 @@ Public Module Program
     <STAThread()>
     Public Sub Main(ByVal args As String())
         Dim vbe As VBE = Open(If(args.Length > 0, args(0), "demo.mdb"))
-        Dim addIn As GalriRia.DORVAFENTools2010Start = Connect(vbe)
+        Dim addIn As GalriRia.DORVAFENTools2010Start = Nothing
+        Try
+            addIn = Connect(vbe)
+        Catch ex As Exception
+            ' As the editor does, a failing add-in is reported and the editor runs without it.
+            MessageBox.Show("The add-in could not be loaded: " & ex.Message, "Microsoft Visual Basic for Applications")
+        End Try
         Application.Run(New EditorWindow(vbe))
-        Disconnect(addIn)
+        If addIn IsNot Nothing Then Disconnect(addIn)
     End Sub
 
     ''' <summary>The editor of the host program that opened the file.</summary>
