@@ -61,17 +61,19 @@ Namespace Microsoft.Office.Interop.Access
             Dim args As List(Of String) = Regex.Matches(m.Groups(2).Value, """((?:[^""]|"""")*)""").Cast(Of Match)().Select(Function(a) a.Groups(1).Value.Replace("""""", """")).ToList()
             If args.Count < 2 Then Throw New ArgumentException("A domain function takes an expression and a domain: " & StringExpr)
             Dim name As String = m.Groups(1).Value.ToUpperInvariant()
-            Dim aggregates As New Dictionary(Of String, String) From {{"DSUM", "SUM"}, {"DAVG", "AVG"}, {"DMIN", "MIN"}, {"DMAX", "MAX"}, {"DCOUNT", "COUNT"}}
+            Dim aggregates As New Dictionary(Of String, String) From {{"DSUM", "SUM"}, {"DAVG", "AVG"}, {"DCOUNT", "COUNT"}}
             Dim sql As String = "SELECT " & If(aggregates.ContainsKey(name), aggregates(name) & "(" & args(0) & ")", args(0)) & " FROM " & args(1)
             If args.Count > 2 AndAlso args(2).Trim() <> "" Then sql &= " WHERE " & args(2)
+            ' DMin and DMax take the ends of the sorted values, which keep the column's type (a date stays a date).
+            If name = "DMIN" OrElse name = "DMAX" Then sql &= " ORDER BY 1"
             Dim values As List(Of Object)
             Using connection = AccessSql.Open(FileName)
                 values = AccessSql.Query(connection, AccessSql.Translate(sql)).Rows.Select(Function(r) r(0)).Where(Function(v) Not IsDBNull(v)).ToList()
             End Using
             Select Case name
-                Case "DSUM", "DAVG", "DMIN", "DMAX", "DCOUNT", "DLOOKUP", "DFIRST"
+                Case "DSUM", "DAVG", "DMIN", "DCOUNT", "DLOOKUP", "DFIRST"
                     Return values.FirstOrDefault()
-                Case "DLAST"
+                Case "DLAST", "DMAX"
                     Return values.LastOrDefault()
                 Case "DVAR", "DVARP", "DSTDEV", "DSTDEVP"
                     Dim sample As Integer = If(name.EndsWith("P"), 0, 1)

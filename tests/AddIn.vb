@@ -34,9 +34,19 @@ Public Module AddIn
 
     ''' <summary>Runs act on the first form of type T once it is shown (a modal dialog included).</summary>
     Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+        WhenShown(Function(f) TypeOf f Is T, Sub(f) act(DirectCast(f, T)))
+    End Sub
+
+    ''' <summary>Runs act on the first shown form whose type name contains typeName: Mono's own
+    ''' dialogs, "MessageBox" (MsgBox) or "DialogForm" (OpenFileDialog).</summary>
+    Public Sub WhenShownNamed(ByVal typeName As String, ByVal act As Action(Of Form))
+        WhenShown(Function(f) f.GetType().Name.Contains(typeName), act)
+    End Sub
+
+    Private Sub WhenShown(ByVal wanted As Func(Of Form, Boolean), ByVal act As Action(Of Form))
         Dim handler As EventHandler = Nothing
         handler = Sub(sender, e)
-                      Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                      Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso wanted(x))
                       If f Is Nothing Then Return
                       RemoveHandler Application.Idle, handler
                       act(f)
@@ -46,17 +56,13 @@ Public Module AddIn
 
     ''' <summary>Runs the test with a registry value set (Nothing deletes it), then puts back what was there.</summary>
     Public Sub WithRegistryValue(ByVal keyPath As String, ByVal name As String, ByVal value As String, ByVal test As Action)
-        Dim key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(keyPath)
-        Dim old As Object = key.GetValue(name)
-        Try
-            If value Is Nothing Then key.DeleteValue(name, False) Else key.SetValue(name, value)
-            test()
-        Finally
-            ' Mono's registry drops this handle once the code under test closes a writable key of the same path.
-            key.Close() : key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(keyPath)
-            If old Is Nothing Then key.DeleteValue(name, False) Else key.SetValue(name, old)
-            key.Close()
-        End Try
+        WithRegistryKept(keyPath,
+            Sub()
+                Using key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(keyPath)
+                    If value Is Nothing Then key.DeleteValue(name, False) Else key.SetValue(name, value)
+                End Using
+                test()
+            End Sub)
     End Sub
 
     ''' <summary>The values of a registry key.</summary>
@@ -87,4 +93,24 @@ Public Module AddIn
     Public Sub ClickOn(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
+
+    ''' <summary>Fills the Access file with the tables Customers and Orders and the saved query
+    ''' qryBigOrders (an SQLite view); dates stored as Mono.Data.Sqlite stores DateTime.</summary>
+    Public Sub FillDemoDatabase(ByVal path As String)
+        Dim db = New Microsoft.Office.Interop.Access.Dao.DBEngine().Workspaces(0).OpenDatabase(path)
+        For Each sql As String In {"CREATE TABLE Customers (ID COUNTER, Name TEXT(50), City TEXT(50))",
+                "INSERT INTO Customers (Name, City) VALUES ('Miller', 'Berlin'), ('Smith', 'Hamburg')",
+                "CREATE TABLE Orders (OrderID COUNTER, CustomerID LONG, OrderDate DATETIME, Amount CURRENCY, Paid YESNO, Note MEMO)",
+                "INSERT INTO Orders (CustomerID, OrderDate, Amount, Paid) VALUES (1, '2024-02-10 00:00:00', 120.5, 1), " &
+                    "(1, '2024-03-05 00:00:00', 80, 0), (1, '2024-04-01 00:00:00', 200.25, 1), (2, '2024-03-20 00:00:00', 50, 1)",
+                "CREATE VIEW qryBigOrders AS SELECT OrderID, CustomerID, Amount" & vbCrLf & "FROM Orders" & vbCrLf & "WHERE Amount > 100"}
+            db.Execute(sql)
+        Next
+        db.Close()
+    End Sub
+
+    ''' <summary>A private field of Mono's dialogs, e.g. a message box's "msgbox_text".</summary>
+    Public Function PrivateField(ByVal obj As Object, ByVal name As String, Optional ByVal type As Type = Nothing) As Object
+        Return If(type, obj.GetType()).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(obj)
+    End Function
 End Module

@@ -1,0 +1,68 @@
+' Job 6: the domain function assistant in Access builds DSum with two criteria over the Orders
+' table, Test shows the sum of the matching rows, Insert puts it in with the TB replacement module;
+' Test of DMax over a date field shows a date.
+Public Class DomainAssiTests
+    Private Const Options As String = "Software\\DORVAFEN\\GalriRia\\Options"
+
+    <Fact>
+    Public Sub DSumWithTwoCriteriaIsTestedAndInsertedWithBasLookup()
+        WithRegistryValue(Options, "UseReplacement", "1", Sub() WithRegistryValue(Options, "UseJP", "0", Sub() WithRegistryValue(Options, "UseTB", "1",
+            Sub()
+                Dim vbe = Start("demo.mdb")
+                FillDemoDatabase(vbe.ActiveVBProject.FileName)
+                Dim message As String = Nothing, expression As String = Nothing
+                WhenShown(Of GalriRia.frmAssiDomaene)(
+                    Sub(f)
+                        f.lstTableQuery.SelectedItem = "Orders"
+                        f.btnNext.PerformClick()
+                        f.cboDFunction.Text = "DSum"
+                        f.cboField.Text = "Amount"
+                        ' A click on the check box (CheckBox has no PerformClick): checks it and runs its Click handler.
+                        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.chkUseKriterium, {EventArgs.Empty})
+                        f.op1.PerformClick()
+                        f.cboCriteria0.Text = "CustomerID" : f.cboOperator0.Text = "=" : f.txtAusdruck0.Text = "1"
+                        f.cboOrAnd1.Text = "And"
+                        f.cboCriteria1.Text = "OrderDate" : f.cboOperator1.Text = ">=" : f.txtAusdruck1.Text = "2024-03-01"
+                        f.btnNext.PerformClick()
+                        expression = f.txtAusgabe.Text
+                        WhenShownNamed("MessageBox", Sub(m)
+                                                           message = PrivateField(m, "msgbox_text")
+                                                           m.Close()
+                                                       End Sub)
+                        f.btnTest.PerformClick()
+                        f.btnInsert.PerformClick()
+                    End Sub)
+                Button(vbe, "DORVAFENTools2010_DomainEditor").Execute()
+
+                Assert.Equal("DSum (""[Amount]"", ""[Orders]"", ""[CustomerID] = 1 And [OrderDate] >= #03/01/2024#"")", expression)
+                Assert.Equal(GalriRia.My.Resources.Texte.strResult & " " & CStr(280.25), message)
+                Assert.Contains("' Created by DORVAFEN Tools 2010" & vbCrLf & "var = tSum (""[Amount]"", ""[Orders]"", ""[CustomerID] = 1 And [OrderDate] >= #03/01/2024#"")",
+                    vbe.ActiveCodePane.CodeModule.Text)
+                Dim bas = vbe.ActiveVBProject.VBComponents.Item("basLookup").CodeModule
+                Assert.Equal(GalriRia.My.Resources.Resources.basLookup.Replace(vbCrLf, vbLf), bas.Lines(1, bas.CountOfLines).Replace(vbCrLf, vbLf))
+            End Sub)))
+    End Sub
+
+    <Fact>
+    Public Sub TestOfDMaxOverADateFieldShowsADate()
+        Dim vbe = Start("demo.mdb")
+        FillDemoDatabase(vbe.ActiveVBProject.FileName)
+        Dim message As String = Nothing
+        WhenShown(Of GalriRia.frmAssiDomaene)(
+            Sub(f)
+                f.lstTableQuery.SelectedItem = "Orders"
+                f.btnNext.PerformClick()
+                f.cboDFunction.Text = "DMax"
+                f.cboField.Text = "OrderDate"
+                f.btnNext.PerformClick()
+                WhenShownNamed("MessageBox", Sub(m)
+                                                 message = PrivateField(m, "msgbox_text")
+                                                 m.Close()
+                                             End Sub)
+                f.btnTest.PerformClick()
+                f.Close()
+            End Sub)
+        Button(vbe, "DORVAFENTools2010_DomainEditor").Execute()
+        Assert.Equal(GalriRia.My.Resources.Texte.strResult & " " & CStr(#4/1/2024#), message)
+    End Sub
+End Class
