@@ -1,6 +1,6 @@
 ' Job 6: the domain function assistant in Access builds DSum with two criteria over the Orders
-' table, Test shows the sum of the matching rows, Insert puts it in with the TB replacement module;
-' Test of DMax over a date field shows a date.
+' table, Test shows the sum of the matching rows, Copy and Insert give the same code with the TB
+' replacement module; the JP replacement renames DSum; Test of DMax over a date field shows a date.
 Public Class DomainAssiTests
     Private Const Options As String = "Software\\DORVAFEN\\GalriRia\\Options"
 
@@ -17,8 +17,7 @@ Public Class DomainAssiTests
                         f.btnNext.PerformClick()
                         f.cboDFunction.Text = "DSum"
                         f.cboField.Text = "Amount"
-                        ' A click on the check box (CheckBox has no PerformClick): checks it and runs its Click handler.
-                        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.chkUseKriterium, {EventArgs.Empty})
+                        ClickOn(f.chkUseKriterium)
                         f.op1.PerformClick()
                         f.cboCriteria0.Text = "CustomerID" : f.cboOperator0.Text = "=" : f.txtAusdruck0.Text = "1"
                         f.cboOrAnd1.Text = "And"
@@ -30,6 +29,7 @@ Public Class DomainAssiTests
                                                            m.Close()
                                                        End Sub)
                         f.btnTest.PerformClick()
+                        f.cmdCopy.PerformClick()
                         f.btnInsert.PerformClick()
                     End Sub)
                 Button(vbe, "DORVAFENTools2010_DomainEditor").Execute()
@@ -38,8 +38,31 @@ Public Class DomainAssiTests
                 Assert.Equal(GalriRia.My.Resources.Texte.strResult & " " & CStr(280.25), message)
                 Assert.Contains("' Created by DORVAFEN Tools 2010" & vbCrLf & "var = tSum (""[Amount]"", ""[Orders]"", ""[CustomerID] = 1 And [OrderDate] >= #03/01/2024#"")",
                     vbe.ActiveCodePane.CodeModule.Text)
+                Assert.Contains(Clipboard.GetText(), vbe.ActiveCodePane.CodeModule.Text)
+                Assert.Contains("var = tSum (", Clipboard.GetText())
                 Dim bas = vbe.ActiveVBProject.VBComponents.Item("basLookup").CodeModule
                 Assert.Equal(GalriRia.My.Resources.Resources.basLookup.Replace(vbCrLf, vbLf), bas.Lines(1, bas.CountOfLines).Replace(vbCrLf, vbLf))
+            End Sub)))
+    End Sub
+
+    <Fact>
+    Public Sub JPReplacementTurnsDSumIntoRstSum()
+        WithRegistryValue(Options, "UseReplacement", "1", Sub() WithRegistryValue(Options, "UseJP", "1", Sub() WithRegistryValue(Options, "UseTB", "0",
+            Sub()
+                Dim vbe = Start("demo.mdb")
+                FillDemoDatabase(vbe.ActiveVBProject.FileName)
+                WhenShown(Of GalriRia.frmAssiDomaene)(
+                    Sub(f)
+                        f.lstTableQuery.SelectedItem = "Orders"
+                        f.btnNext.PerformClick()
+                        f.cboDFunction.Text = "DSum"
+                        f.cboField.Text = "Amount"
+                        f.btnNext.PerformClick()
+                        f.btnInsert.PerformClick()
+                    End Sub)
+                Button(vbe, "DORVAFENTools2010_DomainEditor").Execute()
+                Assert.Contains("var = rstSum (""[Amount]"", ""[Orders]"")", vbe.ActiveCodePane.CodeModule.Text)
+                Assert.NotNull(vbe.ActiveVBProject.VBComponents.Item("basDReplacements"))
             End Sub)))
     End Sub
 
