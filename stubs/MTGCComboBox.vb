@@ -50,7 +50,7 @@ Public Class MTGCComboBox
         End Set
     End Property
 
-    ''' <summary>Selects the item whose first column is the value; otherwise the value is typed into the box.</summary>
+    ''' <summary>Selects and shows the item whose first column is the value; otherwise the value is typed into the box.</summary>
     Public Shadows Property SelectedText As String
         Get
             Return MyBase.SelectedText
@@ -59,6 +59,7 @@ Public Class MTGCComboBox
             Dim i As Integer = FindStringExact(value)
             If i >= 0 Then
                 SelectedIndex = i
+                If Text <> value Then Text = value
             ElseIf MyBase.DropDownStyle <> ComboBoxStyle.DropDownList Then
                 MyBase.SelectedText = value
             End If

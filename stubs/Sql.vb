@@ -21,12 +21,18 @@ Friend Class AccessSql
     End Function
 
     ''' <summary>Carries Access SQL over to SQLite: COUNTER is an auto-numbered key, MEMO a long text,
-    ''' #MM/dd/yyyy# a date literal, and with accessWildcards LIKE patterns take * and ?.</summary>
+    ''' text columns compare and sort without case, #MM/dd/yyyy# is a date literal, and with
+    ''' accessWildcards LIKE patterns take * and ?. String literals stay as written.</summary>
     Friend Shared Function Translate(ByVal sql As String, Optional ByVal accessWildcards As Boolean = True) As String
-        sql = Regex.Replace(sql, "\bCOUNTER\b", "INTEGER PRIMARY KEY AUTOINCREMENT", RegexOptions.IgnoreCase)
-        sql = Regex.Replace(sql, "\bMEMO\b", "LONGTEXT", RegexOptions.IgnoreCase)
-        sql = Regex.Replace(sql, "#(\d{1,2})/(\d{1,2})/(\d{4})#",
-                            Function(m) String.Format("'{0:0000}-{1:00}-{2:00} 00:00:00'", CInt(m.Groups(3).Value), CInt(m.Groups(1).Value), CInt(m.Groups(2).Value)))
+        Dim parts As String() = Regex.Split(sql, "('(?:[^']|'')*')")
+        For i As Integer = 0 To parts.Length - 1 Step 2
+            parts(i) = Regex.Replace(parts(i), "\bCOUNTER\b", "INTEGER PRIMARY KEY AUTOINCREMENT", RegexOptions.IgnoreCase)
+            parts(i) = Regex.Replace(parts(i), "\bMEMO\b", "LONGTEXT COLLATE NOCASE", RegexOptions.IgnoreCase)
+            parts(i) = Regex.Replace(parts(i), "\bTEXT\s*\(\s*\d+\s*\)", "$0 COLLATE NOCASE", RegexOptions.IgnoreCase)
+            parts(i) = Regex.Replace(parts(i), "#(\d{1,2})/(\d{1,2})/(\d{4})#",
+                                     Function(m) String.Format("'{0:0000}-{1:00}-{2:00} 00:00:00'", CInt(m.Groups(3).Value), CInt(m.Groups(1).Value), CInt(m.Groups(2).Value)))
+        Next
+        sql = String.Join("", parts)
         If accessWildcards Then
             sql = Regex.Replace(sql, "(\bLIKE\s*\(?\s*)'((?:[^']|'')*)'", Function(m) m.Groups(1).Value & "'" & m.Groups(2).Value.Replace("*", "%").Replace("?", "_") & "'", RegexOptions.IgnoreCase)
         End If
