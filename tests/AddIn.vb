@@ -34,19 +34,9 @@ Public Module AddIn
 
     ''' <summary>Runs act on the first form of type T once it is shown (a modal dialog included).</summary>
     Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
-        WhenShown(Function(f) TypeOf f Is T, Sub(f) act(DirectCast(f, T)))
-    End Sub
-
-    ''' <summary>Runs act on the first shown form whose type name contains typeName: Mono's own
-    ''' dialogs, "MessageBox" (MsgBox) or "DialogForm" (OpenFileDialog).</summary>
-    Public Sub WhenShownNamed(ByVal typeName As String, ByVal act As Action(Of Form))
-        WhenShown(Function(f) f.GetType().Name.Contains(typeName), act)
-    End Sub
-
-    Private Sub WhenShown(ByVal wanted As Func(Of Form, Boolean), ByVal act As Action(Of Form))
         Dim handler As EventHandler = Nothing
         handler = Sub(sender, e)
-                      Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso wanted(x))
+                      Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
                       If f Is Nothing Then Return
                       RemoveHandler Application.Idle, handler
                       act(f)
@@ -109,8 +99,23 @@ Public Module AddIn
         db.Close()
     End Sub
 
-    ''' <summary>A private field of Mono's dialogs, e.g. a message box's "msgbox_text".</summary>
-    Public Function PrivateField(ByVal obj As Object, ByVal name As String, Optional ByVal type As Type = Nothing) As Object
-        Return If(type, obj.GetType()).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(obj)
+    ''' <summary>Runs the test answering Yes to every message box it shows; returns their texts (Mono's
+    ''' message box form keeps its text in the field msgbox_text).</summary>
+    Public Function AnswerMessageBoxes(ByVal test As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim handler As EventHandler =
+            Sub(sender, e)
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.DialogResult = DialogResult.None AndAlso x.GetType().Name.Contains("MessageBox")).ToList()
+                    texts.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                    f.DialogResult = DialogResult.Yes
+                Next
+            End Sub
+        AddHandler Application.Idle, handler
+        Try
+            test()
+        Finally
+            RemoveHandler Application.Idle, handler
+        End Try
+        Return texts
     End Function
 End Module

@@ -10,7 +10,7 @@ Public Class DomainAssiTests
             Sub()
                 Dim vbe = Start("demo.mdb")
                 FillDemoDatabase(vbe.ActiveVBProject.FileName)
-                Dim message As String = Nothing, expression As String = Nothing
+                Dim expression As String = Nothing
                 WhenShown(Of GalriRia.frmAssiDomaene)(
                     Sub(f)
                         f.lstTableQuery.SelectedItem = "Orders"
@@ -24,18 +24,14 @@ Public Class DomainAssiTests
                         f.cboCriteria1.Text = "OrderDate" : f.cboOperator1.Text = ">=" : f.txtAusdruck1.Text = "2024-03-01"
                         f.btnNext.PerformClick()
                         expression = f.txtAusgabe.Text
-                        WhenShownNamed("MessageBox", Sub(m)
-                                                           message = PrivateField(m, "msgbox_text")
-                                                           m.Close()
-                                                       End Sub)
                         f.btnTest.PerformClick()
                         f.cmdCopy.PerformClick()
                         f.btnInsert.PerformClick()
                     End Sub)
-                Button(vbe, "DORVAFENTools2010_DomainEditor").Execute()
+                Dim messages = AnswerMessageBoxes(Sub() Button(vbe, "DORVAFENTools2010_DomainEditor").Execute())
 
                 Assert.Equal("DSum (""[Amount]"", ""[Orders]"", ""[CustomerID] = 1 And [OrderDate] >= #03/01/2024#"")", expression)
-                Assert.Equal(GalriRia.My.Resources.Texte.strResult & " " & CStr(280.25), message)
+                Assert.Equal({GalriRia.My.Resources.Texte.strResult & " " & CStr(280.25)}, messages)
                 Assert.Contains("' Created by DORVAFEN Tools 2010" & vbCrLf & "var = tSum (""[Amount]"", ""[Orders]"", ""[CustomerID] = 1 And [OrderDate] >= #03/01/2024#"")",
                     vbe.ActiveCodePane.CodeModule.Text)
                 Assert.Contains(Clipboard.GetText(), vbe.ActiveCodePane.CodeModule.Text)
@@ -70,7 +66,6 @@ Public Class DomainAssiTests
     Public Sub TestOfDMaxOverADateFieldShowsADate()
         Dim vbe = Start("demo.mdb")
         FillDemoDatabase(vbe.ActiveVBProject.FileName)
-        Dim message As String = Nothing
         WhenShown(Of GalriRia.frmAssiDomaene)(
             Sub(f)
                 f.lstTableQuery.SelectedItem = "Orders"
@@ -78,14 +73,10 @@ Public Class DomainAssiTests
                 f.cboDFunction.Text = "DMax"
                 f.cboField.Text = "OrderDate"
                 f.btnNext.PerformClick()
-                WhenShownNamed("MessageBox", Sub(m)
-                                                 message = PrivateField(m, "msgbox_text")
-                                                 m.Close()
-                                             End Sub)
                 f.btnTest.PerformClick()
                 f.Close()
             End Sub)
-        Button(vbe, "DORVAFENTools2010_DomainEditor").Execute()
-        Assert.Equal(GalriRia.My.Resources.Texte.strResult & " " & CStr(#4/1/2024#), message)
+        Dim messages = AnswerMessageBoxes(Sub() Button(vbe, "DORVAFENTools2010_DomainEditor").Execute())
+        Assert.Equal({GalriRia.My.Resources.Texte.strResult & " " & CStr(#4/1/2024#)}, messages)
     End Sub
 End Class

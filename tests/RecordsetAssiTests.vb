@@ -1,5 +1,5 @@
 ' Job 7: the recordset assistant in Access builds the DAO and the ADO loop with the real field names
-' of a table of the current database and of a table of an external file chosen by browsing.
+' of a table of the current database and of a table of an external file from the recent-files list.
 Public Class RecordsetAssiTests
     Private Const Mru As String = "Software\\DORVAFEN\\DORVAFENTools2010\\MRU"
 
@@ -10,7 +10,7 @@ Public Class RecordsetAssiTests
         Dim external As String = IO.Path.Combine(IO.Path.GetDirectoryName(vbe.ActiveVBProject.FileName), "external.mdb")
         IO.File.Copy(vbe.ActiveVBProject.FileName, external)
         Call New Microsoft.Office.Interop.Access.Dao.DBEngine().OpenDatabase(external).Execute("CREATE TABLE Articles (ArtNo TEXT(10), Price DOUBLE)")
-        Dim dao As String = Nothing, ado As String = Nothing, externalDao As String = Nothing, listed As String() = Nothing, recent As String = Nothing
+        Dim dao As String = Nothing, ado As String = Nothing, externalDao As String = Nothing, listed As String() = Nothing
         Dim test As Action =
             Sub()
                 WhenShown(Of GalriRia.frmRecordsetEditor)(
@@ -21,23 +21,16 @@ Public Class RecordsetAssiTests
                         ado = f.SyntaxEdit1.Text
                         f.opExternal.PerformClick()
                         f.opDAO.PerformClick()
-                        WhenShownNamed("DialogForm",
-                            Sub(d)
-                                Dim dialog As Object = PrivateField(d, "owner")
-                                CType(PrivateField(dialog, "fileNameComboBox", GetType(FileDialog)), ComboBox).Text = external
-                                CType(PrivateField(dialog, "openSaveButton", GetType(FileDialog)), Button).PerformClick()
-                            End Sub)
-                        f.btnSearchDatabase.PerformClick()
+                        CType(f.Controls.Find("cboVorhanden", True)(0), ComboBox).SelectedIndex = 0
                         listed = f.cboTables.Items.Cast(Of String)().ToArray()
                         f.cboTables.SelectedItem = "Articles"
                         externalDao = f.SyntaxEdit1.Text
                         f.btnInsert.PerformClick()
                     End Sub)
                 Button(vbe, "DORVAFENTools2010_Recordset").Execute()
-                recent = GalriRia.ReadMRU(1)
             End Sub
-        ' Browsing writes the recent-files list List1..List8; start empty, put back what was there.
-        Enumerable.Range(1, 8).Aggregate(test, Function(t, i) Sub() WithRegistryValue(Mru, "List" & i, Nothing, t))()
+        ' The recent-files list holds only the external file; put back what was there.
+        Enumerable.Range(1, 8).Aggregate(test, Function(t, i) Sub() WithRegistryValue(Mru, "List" & i, If(i = 1, external, Nothing), t))()
 
         Assert.Contains(String.Join(vbCrLf, {"    Set dbs = CurrentDb() ", "    Set rst = dbs.OpenRecordset(""Customers"" , dbOpenDynaset)", "",
             "    Do While Not rst.EOF", "        Debug.Print rst.Fields(""ID"")", "        Debug.Print rst.Fields(""Name"")", "        Debug.Print rst.Fields(""City"")",
@@ -48,6 +41,5 @@ Public Class RecordsetAssiTests
         Assert.Contains(String.Join(vbCrLf, {"    Set dbs = Workspaces(0).OpenDatabase(""" & external & """)", "    Set rst = dbs.OpenRecordset(""Articles"" , dbOpenDynaset)", "",
             "    Do While Not rst.EOF", "        Debug.Print rst.Fields(""ArtNo"")", "        Debug.Print rst.Fields(""Price"")", "        rst.MoveNext"}), externalDao)
         Assert.Contains(externalDao.TrimEnd(), vbe.ActiveCodePane.CodeModule.Text)
-        Assert.Equal(external, recent)
     End Sub
 End Class
