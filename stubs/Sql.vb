@@ -34,7 +34,10 @@ Friend Class AccessSql
         Next
         sql = String.Join("", parts)
         If accessWildcards Then
-            sql = Regex.Replace(sql, "(\bLIKE\s*\(?\s*)'((?:[^']|'')*)'", Function(m) m.Groups(1).Value & "'" & m.Groups(2).Value.Replace("*", "%").Replace("?", "_") & "'", RegexOptions.IgnoreCase)
+            ' SQLite's own wildcards % and _ are plain characters in Access: they are escaped.
+            sql = Regex.Replace(sql, "(\bLIKE\s*)(\(\s*)?'((?:[^']|'')*)'(\s*\))?",
+                                Function(m) m.Groups(1).Value & m.Groups(2).Value & "'" & Regex.Replace(m.Groups(3).Value, "[\\%_]", "\$0").Replace("*", "%").Replace("?", "_") & "'" &
+                                            m.Groups(4).Value & If(m.Groups(2).Success AndAlso Not m.Groups(4).Success, "", " ESCAPE '\'"), RegexOptions.IgnoreCase)
         End If
         Return sql
     End Function
