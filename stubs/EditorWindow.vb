@@ -46,6 +46,7 @@ Namespace Microsoft.Vbe.Interop
                             context.Items.Add(MenuItem(c))
                         Next
                         mCode.ContextMenuStrip = context
+                        mCode.ContextMenu = Nothing
                     End If
                 ElseIf bar.Visible AndAlso bar.Type = MsoBarType.msoBarTypeNormal Then
                     Dim strip As New ToolStrip

@@ -96,6 +96,12 @@ Namespace QWhale.Editor
         Public Property Lexer As QWhale.Syntax.SyntaxParser
         Public Property UseDefaultMenu As Boolean
 
+        ''' <summary>The form's context menu replaces the text box's own.</summary>
+        Protected Overrides Sub OnContextMenuStripChanged(ByVal e As EventArgs)
+            MyBase.OnContextMenuStripChanged(e)
+            If ContextMenuStrip IsNot Nothing Then ContextMenu = Nothing
+        End Sub
+
         ''' <summary>Puts the caret at column x of line y (both 0-based).</summary>
         Public Sub MoveTo(ByVal x As Integer, ByVal y As Integer)
             Dim pos As Integer = GetFirstCharIndexFromLine(Math.Min(y, Math.Max(Lines.Length - 1, 0)))
