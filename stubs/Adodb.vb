@@ -72,35 +72,11 @@ Namespace ADODB
     End Class
 
     Public Class Fields
-        Implements IEnumerable
+        Inherits StandInItems(Of Field)
 
-        Private ReadOnly mFields As List(Of Field)
-
-        Friend Sub New(ByVal fields As List(Of Field))
-            mFields = fields
+        Friend Sub New(ByVal fields As IEnumerable(Of Field))
+            MyBase.New(0, Function(f) f.Name, fields)
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return mFields.Count
-            End Get
-        End Property
-
-        ''' <summary>A field by its 0-based index or by name.</summary>
-        Default Public ReadOnly Property Item(ByVal Index As Object) As Field
-            Get
-                If TypeOf Index Is String Then
-                    Dim found As Field = mFields.FirstOrDefault(Function(f) String.Equals(f.Name, CStr(Index), StringComparison.OrdinalIgnoreCase))
-                    If found Is Nothing Then Throw New ArgumentException("Item cannot be found in the collection: " & CStr(Index))
-                    Return found
-                End If
-                Return mFields(CInt(Index))
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return mFields.GetEnumerator()
-        End Function
     End Class
 
     Public Class Recordset

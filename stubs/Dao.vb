@@ -95,49 +95,14 @@ Namespace Microsoft.Office.Interop.Access.Dao
         End Sub
     End Class
 
-    ''' <summary>A collection of named items, by 0-based index or by name.</summary>
-    Public Class Items(Of T)
-        Implements IEnumerable
-
-        Private ReadOnly mItems As List(Of T)
-        Private ReadOnly mName As Func(Of T, String)
-
-        Friend Sub New(ByVal items As IEnumerable(Of T), ByVal name As Func(Of T, String))
-            mItems = items.ToList()
-            mName = name
-        End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return mItems.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal Index As Object) As T
-            Get
-                If TypeOf Index Is String Then
-                    For Each i As T In mItems
-                        If String.Equals(mName(i), CStr(Index), StringComparison.OrdinalIgnoreCase) Then Return i
-                    Next
-                    Throw New ArgumentException("Item not found in this collection: " & CStr(Index))
-                End If
-                Return mItems(CInt(Index))
-            End Get
-        End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return mItems.GetEnumerator()
-        End Function
-    End Class
-
     Public Class TableDef
         Public Property Name As String
     End Class
 
     Public Class TableDefs
-        Inherits Items(Of TableDef)
+        Inherits StandInItems(Of TableDef)
         Friend Sub New(ByVal items As IEnumerable(Of TableDef))
-            MyBase.New(items, Function(t) t.Name)
+            MyBase.New(0, Function(t) t.Name, items)
         End Sub
     End Class
 
@@ -147,9 +112,9 @@ Namespace Microsoft.Office.Interop.Access.Dao
     End Class
 
     Public Class QueryDefs
-        Inherits Items(Of QueryDef)
+        Inherits StandInItems(Of QueryDef)
         Friend Sub New(ByVal items As IEnumerable(Of QueryDef))
-            MyBase.New(items, Function(q) q.Name)
+            MyBase.New(0, Function(q) q.Name, items)
         End Sub
     End Class
 
@@ -159,9 +124,9 @@ Namespace Microsoft.Office.Interop.Access.Dao
     End Class
 
     Public Class Properties
-        Inherits Items(Of [Property])
+        Inherits StandInItems(Of [Property])
         Friend Sub New(ByVal items As IEnumerable(Of [Property]))
-            MyBase.New(items, Function(p) p.Name)
+            MyBase.New(0, Function(p) p.Name, items)
         End Sub
     End Class
 
@@ -191,9 +156,9 @@ Namespace Microsoft.Office.Interop.Access.Dao
     End Class
 
     Public Class Fields
-        Inherits Items(Of Field)
+        Inherits StandInItems(Of Field)
         Friend Sub New(ByVal items As IEnumerable(Of Field))
-            MyBase.New(items, Function(f) f.Name)
+            MyBase.New(0, Function(f) f.Name, items)
         End Sub
     End Class
 

@@ -105,21 +105,11 @@ Namespace Microsoft.Office.Core
     End Class
 
     Public Class CommandBarControls
-        Implements IEnumerable
+        Inherits StandInItems(Of CommandBarControl)
 
-        Private ReadOnly mControls As New List(Of CommandBarControl)
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return mControls.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal Index As Object) As CommandBarControl
-            Get
-                Return mControls(CInt(Index) - 1)
-            End Get
-        End Property
+        Friend Sub New()
+            MyBase.New(1, Function(c) c.Caption)
+        End Sub
 
         Public Function Add(Optional ByVal Type As Object = Nothing, Optional ByVal Id As Object = Nothing, Optional ByVal Parameter As Object = Nothing, Optional ByVal Before As Object = Nothing, Optional ByVal Temporary As Object = Nothing) As CommandBarControl
             Dim c As CommandBarControl
@@ -129,12 +119,8 @@ Namespace Microsoft.Office.Core
                 c = New CommandBarButton
             End If
             If Id IsNot Nothing Then c.Id = CInt(Id)
-            If Before IsNot Nothing Then mControls.Insert(CInt(Before) - 1, c) Else mControls.Add(c)
+            If Before IsNot Nothing Then List.Insert(CInt(Before) - 1, c) Else List.Add(c)
             Return c
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return mControls.GetEnumerator()
         End Function
     End Class
 

@@ -43,7 +43,7 @@ Namespace Microsoft.Vbe.Interop
             file.CommandBar.Name = "File"
             file.Controls.Add(MsoControlType.msoControlButton, 752).Caption = "&Close and Return to " & hostName
             CommandBars.Add("Code Window", MsoBarPosition.msoBarPopup)
-            Windows.Add(New Window With {.Caption = "Immediate", .Type = vbext_WindowType.vbext_wt_Immediate})
+            Windows.List.Add(New Window With {.Caption = "Immediate", .Type = vbext_WindowType.vbext_wt_Immediate})
         End Sub
 
         ''' <summary>Opens the code pane of a component and makes it the active one.</summary>
@@ -51,7 +51,7 @@ Namespace Microsoft.Vbe.Interop
             Dim pane As CodePane = CodePanes.Cast(Of CodePane)().FirstOrDefault(Function(p) p.CodeModule Is component.CodeModule)
             If pane Is Nothing Then
                 pane = New CodePane(component.CodeModule)
-                CodePanes.Add(pane)
+                CodePanes.List.Add(pane)
             End If
             ActiveCodePane = pane
             Return pane
@@ -59,43 +59,21 @@ Namespace Microsoft.Vbe.Interop
     End Class
 
     Public Class VBProjects
-        Implements IEnumerable
+        Inherits StandInItems(Of VBProject)
 
-        Private ReadOnly mProjects As New List(Of VBProject)
         Private ReadOnly mVBE As VBE
 
         Friend Sub New(ByVal vbe As VBE)
+            MyBase.New(1, Function(p) p.Name)
             mVBE = vbe
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return mProjects.Count
-            End Get
-        End Property
-
-        ''' <summary>A project by its 1-based index or by name.</summary>
-        Default Public ReadOnly Property Item(ByVal Index As Object) As VBProject
-            Get
-                If TypeOf Index Is String Then
-                    Dim found As VBProject = mProjects.FirstOrDefault(Function(p) String.Equals(p.Name, CStr(Index), StringComparison.OrdinalIgnoreCase))
-                    If found Is Nothing Then Throw New ArgumentException("Project not found: " & CStr(Index))
-                    Return found
-                End If
-                Return mProjects(CInt(Index) - 1)
-            End Get
-        End Property
 
         ''' <summary>Adds the project of a file that the host opened.</summary>
         Public Function Add(ByVal name As String, ByVal fileName As String) As VBProject
             Dim project As New VBProject(mVBE, name, fileName)
-            mProjects.Add(project)
+            List.Add(project)
             If mVBE.ActiveVBProject Is Nothing Then mVBE.ActiveVBProject = project
             Return project
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return mProjects.GetEnumerator()
         End Function
     End Class
 
@@ -115,9 +93,7 @@ Namespace Microsoft.Vbe.Interop
     End Class
 
     Public Class VBComponents
-        Implements IEnumerable
-
-        Private ReadOnly mComponents As New List(Of VBComponent)
+        Inherits StandInItems(Of VBComponent)
 
         Public ReadOnly Property VBE As VBE
 
@@ -125,51 +101,30 @@ Namespace Microsoft.Vbe.Interop
         Public Event Changed As EventHandler
 
         Friend Sub New(ByVal vbe As VBE)
+            MyBase.New(1, Function(c) c.Name)
             Me.VBE = vbe
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return mComponents.Count
-            End Get
-        End Property
-
-        ''' <summary>A component by its 1-based index or by name.</summary>
-        Default Public ReadOnly Property Item(ByVal Index As Object) As VBComponent
-            Get
-                If TypeOf Index Is String Then
-                    Dim found As VBComponent = mComponents.FirstOrDefault(Function(c) String.Equals(c.Name, CStr(Index), StringComparison.OrdinalIgnoreCase))
-                    If found Is Nothing Then Throw New ArgumentException("Component not found: " & CStr(Index))
-                    Return found
-                End If
-                Return mComponents(CInt(Index) - 1)
-            End Get
-        End Property
 
         Public Function Add(ByVal ComponentType As vbext_ComponentType) As VBComponent
             Dim prefix As String = If(ComponentType = vbext_ComponentType.vbext_ct_ClassModule, "Class", "Module")
             Dim n As Integer = 1
-            While mComponents.Any(Function(c) c.Name = prefix & n)
+            While List.Any(Function(c) c.Name = prefix & n)
                 n += 1
             End While
             Dim component As New VBComponent(Me, prefix & n, ComponentType)
-            mComponents.Add(component)
+            List.Add(component)
             RaiseEvent Changed(Me, EventArgs.Empty)
             Return component
         End Function
 
         Public Sub Remove(ByVal VBComponent As VBComponent)
-            mComponents.Remove(VBComponent)
+            List.Remove(VBComponent)
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
         Friend Sub OnRenamed()
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return mComponents.ToList().GetEnumerator()
-        End Function
     End Class
 
     Public Class VBComponent
@@ -343,29 +298,11 @@ Namespace Microsoft.Vbe.Interop
     End Class
 
     Public Class CodePanes
-        Implements IEnumerable
+        Inherits StandInItems(Of CodePane)
 
-        Private ReadOnly mPanes As New List(Of CodePane)
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return mPanes.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal Index As Object) As CodePane
-            Get
-                Return mPanes(CInt(Index) - 1)
-            End Get
-        End Property
-
-        Friend Sub Add(ByVal pane As CodePane)
-            mPanes.Add(pane)
+        Friend Sub New()
+            MyBase.New(1, Nothing)
         End Sub
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return mPanes.GetEnumerator()
-        End Function
     End Class
 
     ''' <summary>A code pane: its module and the selection in it (lines and columns 1-based).</summary>
@@ -400,23 +337,11 @@ Namespace Microsoft.Vbe.Interop
     End Class
 
     Public Class Windows
-        Implements IEnumerable
+        Inherits StandInItems(Of Window)
 
-        Private ReadOnly mWindows As New List(Of Window)
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return mWindows.Count
-            End Get
-        End Property
-
-        Friend Sub Add(ByVal window As Window)
-            mWindows.Add(window)
+        Friend Sub New()
+            MyBase.New(1, Function(w) w.Caption)
         End Sub
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return mWindows.GetEnumerator()
-        End Function
     End Class
 
     Public Class Reference
@@ -425,18 +350,16 @@ Namespace Microsoft.Vbe.Interop
     End Class
 
     Public Class References
-        Implements IEnumerable
+        Inherits StandInItems(Of Reference)
 
-        Private ReadOnly mReferences As New List(Of Reference)
+        Friend Sub New()
+            MyBase.New(1, Function(r) r.Name)
+        End Sub
 
         Public Function AddFromGuid(ByVal Guid As String, ByVal Major As Integer, ByVal Minor As Integer) As Reference
             Dim reference As New Reference With {.Guid = Guid, .Name = Guid}
-            mReferences.Add(reference)
+            List.Add(reference)
             Return reference
-        End Function
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return mReferences.GetEnumerator()
         End Function
     End Class
 End Namespace
