@@ -282,7 +282,7 @@ Public Class frmFunctionEditor
         MakeErrorFuss = MakeErrorFuss & "            " & Chr(34) & "In Function:" & Chr(34) & " & vbTab & strProcName  & vbCrLf & _ " & vbCrLf
         MakeErrorFuss = MakeErrorFuss & "            " & Chr(34) & My.Resources.Texte.FuctionErrNumber & Chr(34) & " & vbTab & Err.Number & vbCrLf & _ " & vbCrLf
         MakeErrorFuss = MakeErrorFuss & "            " & Chr(34) & My.Resources.Texte.FunctionErrDescription & Chr(34) & " & vbTab & Err.Description,vbCritical, _ " & vbCrLf
-        MakeErrorFuss = MakeErrorFuss & "            " & Chr(34) & My.Resources.Texte.FunctionErrIn & Chr(34) & " & Chr(34) & strProcName & Chr(34)" & vbCrLf
+        MakeErrorFuss = MakeErrorFuss & "            " & Chr(34) & My.Resources.Texte.FunctionErrIn & Chr(34) & " & Chr$(34) & strProcName & Chr$(34)" & vbCrLf
 
         MakeErrorFuss = MakeErrorFuss & "            Resume " & p_ProcName & "_Exit" & vbCrLf
 
