@@ -71,14 +71,6 @@ Namespace ADODB
         End Sub
     End Class
 
-    Public Class Fields
-        Inherits StandInItems(Of Field)
-
-        Friend Sub New(ByVal fields As IEnumerable(Of Field))
-            MyBase.New(0, Function(f) f.Name, fields)
-        End Sub
-    End Class
-
     Public Class Recordset
         Private mResult As AccessSql.Result
         Private mPosition As Integer
@@ -112,9 +104,9 @@ Namespace ADODB
             mPosition += 1
         End Sub
 
-        Public ReadOnly Property Fields As Fields
+        Public ReadOnly Property Fields As StandInItems(Of Field)
             Get
-                Return New Fields(mResult.Names.Select(Function(n, i) New Field(n, AdoType(mResult.Types(i)), If(EOF, Nothing, mResult.Rows(mPosition)(i)))).ToList())
+                Return New StandInItems(Of Field)(0, Function(f) f.Name, mResult.Names.Select(Function(n, i) New Field(n, AdoType(mResult.Types(i)), If(EOF, Nothing, mResult.Rows(mPosition)(i)))).ToList())
             End Get
         End Property
 

@@ -72,21 +72,21 @@ Namespace Microsoft.Office.Interop.Access.Dao
             Return New Recordset(mConnection, AccessSql.Translate(sql))
         End Function
 
-        Public ReadOnly Property TableDefs As TableDefs
+        Public ReadOnly Property TableDefs As StandInItems(Of TableDef)
             Get
-                Return New TableDefs(AccessSql.Names(mConnection, "table").Select(Function(n) New TableDef With {.Name = n}))
+                Return New StandInItems(Of TableDef)(0, Function(t) t.Name, AccessSql.Names(mConnection, "table").Select(Function(n) New TableDef With {.Name = n}))
             End Get
         End Property
 
-        Public ReadOnly Property QueryDefs As QueryDefs
+        Public ReadOnly Property QueryDefs As StandInItems(Of QueryDef)
             Get
-                Return New QueryDefs(AccessSql.Names(mConnection, "view").Select(Function(n) New QueryDef With {.Name = n, .SQL = AccessSql.ViewSql(mConnection, n)}))
+                Return New StandInItems(Of QueryDef)(0, Function(q) q.Name, AccessSql.Names(mConnection, "view").Select(Function(n) New QueryDef With {.Name = n, .SQL = AccessSql.ViewSql(mConnection, n)}))
             End Get
         End Property
 
-        Public ReadOnly Property Properties As Properties
+        Public ReadOnly Property Properties As StandInItems(Of [Property])
             Get
-                Return New Properties({New [Property] With {.Name = "Name", .Value = Name}})
+                Return New StandInItems(Of [Property])(0, Function(p) p.Name, {New [Property] With {.Name = "Name", .Value = Name}})
             End Get
         End Property
 
@@ -99,35 +99,14 @@ Namespace Microsoft.Office.Interop.Access.Dao
         Public Property Name As String
     End Class
 
-    Public Class TableDefs
-        Inherits StandInItems(Of TableDef)
-        Friend Sub New(ByVal items As IEnumerable(Of TableDef))
-            MyBase.New(0, Function(t) t.Name, items)
-        End Sub
-    End Class
-
     Public Class QueryDef
         Public Property Name As String
         Public Property SQL As String
     End Class
 
-    Public Class QueryDefs
-        Inherits StandInItems(Of QueryDef)
-        Friend Sub New(ByVal items As IEnumerable(Of QueryDef))
-            MyBase.New(0, Function(q) q.Name, items)
-        End Sub
-    End Class
-
     Public Class [Property]
         Public Property Name As String
         Public Property Value As Object
-    End Class
-
-    Public Class Properties
-        Inherits StandInItems(Of [Property])
-        Friend Sub New(ByVal items As IEnumerable(Of [Property]))
-            MyBase.New(0, Function(p) p.Name, items)
-        End Sub
     End Class
 
     Public Class Field
@@ -153,13 +132,6 @@ Namespace Microsoft.Office.Interop.Access.Dao
                 mRecordset.SetValue(mIndex, v)
             End Set
         End Property
-    End Class
-
-    Public Class Fields
-        Inherits StandInItems(Of Field)
-        Friend Sub New(ByVal items As IEnumerable(Of Field))
-            MyBase.New(0, Function(f) f.Name, items)
-        End Sub
     End Class
 
     ''' <summary>The rows of a table or query. Edit, AddNew and Delete act on the table the SQL
@@ -192,12 +164,6 @@ Namespace Microsoft.Office.Interop.Access.Dao
             End Get
         End Property
 
-        Public ReadOnly Property BOF As Boolean
-            Get
-                Return Result.Rows.Count = 0
-            End Get
-        End Property
-
         Public ReadOnly Property RecordCount As Integer
             Get
                 Return Result.Rows.Count
@@ -209,9 +175,9 @@ Namespace Microsoft.Office.Interop.Access.Dao
             mPosition += 1
         End Sub
 
-        Public ReadOnly Property Fields As Fields
+        Public ReadOnly Property Fields As StandInItems(Of Field)
             Get
-                Return New Fields(Enumerable.Range(0, Result.Names.Count).Select(Function(i) New Field(Me, i)))
+                Return New StandInItems(Of Field)(0, Function(f) f.Name, Enumerable.Range(0, Result.Names.Count).Select(Function(i) New Field(Me, i)))
             End Get
         End Property
 

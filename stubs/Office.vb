@@ -130,7 +130,6 @@ Namespace Microsoft.Office.Core
         Public Property DescriptionText As String = ""
         Public Property Id As Integer
         Public Property Enabled As Boolean = True
-        Public Property Visible As Boolean = True
         Public Property BeginGroup As Boolean
         Public Overridable ReadOnly Property Type As MsoControlType
             Get

@@ -29,8 +29,8 @@ Namespace Microsoft.Vbe.Interop
     Public Class VBE
         Public ReadOnly Property CommandBars As New CommandBars
         Public ReadOnly Property VBProjects As New VBProjects(Me)
-        Public ReadOnly Property CodePanes As New CodePanes
-        Public ReadOnly Property Windows As New Windows
+        Public ReadOnly Property CodePanes As New StandInItems(Of CodePane)(1, Nothing)
+        Public ReadOnly Property Windows As New StandInItems(Of Window)(1, Function(w) w.Caption)
         Public Property ActiveVBProject As VBProject
         Public Property ActiveCodePane As CodePane
 
@@ -150,12 +150,6 @@ Namespace Microsoft.Vbe.Interop
                 mCollection.OnRenamed()
             End Set
         End Property
-
-        Public ReadOnly Property Collection As VBComponents
-            Get
-                Return mCollection
-            End Get
-        End Property
     End Class
 
     ''' <summary>The code of a component, kept as lines (1-based as in VBA).</summary>
@@ -189,11 +183,6 @@ Namespace Microsoft.Vbe.Interop
         Public Sub InsertLines(ByVal Line As Integer, ByVal [String] As String)
             Dim index As Integer = Math.Max(0, Math.Min(Line - 1, mLines.Count))
             mLines.InsertRange(index, SplitLines([String]))
-            RaiseEvent Changed(Me, EventArgs.Empty)
-        End Sub
-
-        Public Sub DeleteLines(ByVal StartLine As Integer, Optional ByVal Count As Integer = 1)
-            mLines.RemoveRange(StartLine - 1, Count)
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
@@ -289,20 +278,6 @@ Namespace Microsoft.Vbe.Interop
             If p Is Nothing Then Throw New ArgumentException("Sub or Function not defined: " & ProcName)
             Return p.Item4 - p.Item3 + 1
         End Function
-
-        Public Function ProcStartLine(ByVal ProcName As String, ByVal ProcKind As vbext_ProcKind) As Integer
-            Dim p = Procedures().FirstOrDefault(Function(x) String.Equals(x.Item1, ProcName, StringComparison.OrdinalIgnoreCase) AndAlso x.Item2 = ProcKind)
-            If p Is Nothing Then Throw New ArgumentException("Sub or Function not defined: " & ProcName)
-            Return p.Item3
-        End Function
-    End Class
-
-    Public Class CodePanes
-        Inherits StandInItems(Of CodePane)
-
-        Friend Sub New()
-            MyBase.New(1, Nothing)
-        End Sub
     End Class
 
     ''' <summary>A code pane: its module and the selection in it (lines and columns 1-based).</summary>
@@ -333,20 +308,10 @@ Namespace Microsoft.Vbe.Interop
     Public Class Window
         Public Property Caption As String
         Public Property Type As vbext_WindowType
-        Public Property Visible As Boolean
-    End Class
-
-    Public Class Windows
-        Inherits StandInItems(Of Window)
-
-        Friend Sub New()
-            MyBase.New(1, Function(w) w.Caption)
-        End Sub
     End Class
 
     Public Class Reference
         Public Property Name As String
-        Public Property Guid As String
     End Class
 
     Public Class References
@@ -357,7 +322,7 @@ Namespace Microsoft.Vbe.Interop
         End Sub
 
         Public Function AddFromGuid(ByVal Guid As String, ByVal Major As Integer, ByVal Minor As Integer) As Reference
-            Dim reference As New Reference With {.Guid = Guid, .Name = Guid}
+            Dim reference As New Reference With {.Name = Guid}
             List.Add(reference)
             Return reference
         End Function
