@@ -14,7 +14,7 @@ Namespace Microsoft.Office.Interop.Access
 
         Public ReadOnly Property VBE As Microsoft.Vbe.Interop.VBE
         Public ReadOnly Property FileName As String
-        Public Property Version As String = "14.0"
+        Private mConnection As ADODB.Connection
 
         ''' <summary>Access with the file open in its VBA editor.</summary>
         Public Sub New(ByVal fileName As String, ByVal vbe As Microsoft.Vbe.Interop.VBE)
@@ -28,12 +28,8 @@ Namespace Microsoft.Office.Interop.Access
             Return Running.LastOrDefault(Function(a) String.Equals(IO.Path.GetFullPath(a.FileName), IO.Path.GetFullPath(fileName), StringComparison.OrdinalIgnoreCase))
         End Function
 
-        Public Sub Quit()
-            Running.Remove(Me)
-        End Sub
-
         Public Function SysCmd(ByVal Action As AcSysCmdAction, Optional ByVal Argument2 As Object = Nothing, Optional ByVal Argument3 As Object = Nothing) As Object
-            If Action = AcSysCmdAction.acSysCmdAccessVer Then Return Version
+            If Action = AcSysCmdAction.acSysCmdAccessVer Then Return "14.0"
             Return Nothing
         End Function
 
@@ -47,9 +43,14 @@ Namespace Microsoft.Office.Interop.Access
             End Get
         End Property
 
+        ''' <summary>The project, with one ADO connection to the file for the whole session.</summary>
         Public ReadOnly Property CurrentProject As CurrentProject
             Get
-                Return New CurrentProject(FileName)
+                If mConnection Is Nothing Then
+                    mConnection = New ADODB.Connection
+                    mConnection.Open("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & FileName)
+                End If
+                Return New CurrentProject With {.Connection = mConnection}
             End Get
         End Property
 
@@ -126,19 +127,7 @@ Namespace Microsoft.Office.Interop.Access
     End Class
 
     Public Class CurrentProject
-        Private ReadOnly mFileName As String
-
-        Friend Sub New(ByVal fileName As String)
-            mFileName = fileName
-        End Sub
-
-        Public ReadOnly Property Connection As ADODB.Connection
-            Get
-                Dim c As New ADODB.Connection
-                c.Open("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & mFileName)
-                Return c
-            End Get
-        End Property
+        Public Property Connection As ADODB.Connection
     End Class
 End Namespace
 
