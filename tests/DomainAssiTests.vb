@@ -4,6 +4,15 @@
 Public Class DomainAssiTests
     Private Const Options As String = "Software\\DORVAFEN\\GalriRia\\Options"
 
+    ''' <summary>Chooses the table Orders, the function and the field, and goes on to the built expression.</summary>
+    Private Sub BuildOnOrders(ByVal f As GalriRia.frmAssiDomaene, ByVal dFunction As String, ByVal field As String)
+        f.lstTableQuery.SelectedItem = "Orders"
+        f.btnNext.PerformClick()
+        f.cboDFunction.Text = dFunction
+        f.cboField.Text = field
+        f.btnNext.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub DSumWithTwoCriteriaIsTestedAndInsertedWithBasLookup()
         WithRegistryValue(Options, "UseReplacement", "1", Sub() WithRegistryValue(Options, "UseJP", "0", Sub() WithRegistryValue(Options, "UseTB", "1",
@@ -49,11 +58,7 @@ Public Class DomainAssiTests
                 FillDemoDatabase(vbe.ActiveVBProject.FileName)
                 WhenShown(Of GalriRia.frmAssiDomaene)(
                     Sub(f)
-                        f.lstTableQuery.SelectedItem = "Orders"
-                        f.btnNext.PerformClick()
-                        f.cboDFunction.Text = "DSum"
-                        f.cboField.Text = "Amount"
-                        f.btnNext.PerformClick()
+                        BuildOnOrders(f, "DSum", "Amount")
                         f.btnInsert.PerformClick()
                     End Sub)
                 Button(vbe, "DORVAFENTools2010_DomainEditor").Execute()
@@ -68,11 +73,7 @@ Public Class DomainAssiTests
         FillDemoDatabase(vbe.ActiveVBProject.FileName)
         WhenShown(Of GalriRia.frmAssiDomaene)(
             Sub(f)
-                f.lstTableQuery.SelectedItem = "Orders"
-                f.btnNext.PerformClick()
-                f.cboDFunction.Text = "DMax"
-                f.cboField.Text = "OrderDate"
-                f.btnNext.PerformClick()
+                BuildOnOrders(f, "DMax", "OrderDate")
                 f.btnTest.PerformClick()
                 f.Close()
             End Sub)
