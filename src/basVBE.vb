@@ -128,7 +128,7 @@ Module basVBE
         sTmp = False
 
         'processing
-        For i = iStart To (iEnd + iStart)
+        For i = iStart To (iEnd + iStart - 1)
             sString = MyCodeModule.Lines(i, 1)
 
             ' The first line that contains strProc and does not start with a comment mark is taken

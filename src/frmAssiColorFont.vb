@@ -51,9 +51,9 @@ Public Class frmAssiColorFont
         cboMax.SelectedItem = 7
         ' These values match the fallbacks used in btnTest_Click (10, 8 and 72). If you change
         ' one, change the other so both stay in step.
-        cboDefault.Text = "10"
         cboMin.Text = "8"
         cboMax.Text = "72"
+        cboDefault.Text = "10"
         grpResult.Visible = False
 
         chkFontExtended.Checked = True

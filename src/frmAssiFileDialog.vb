@@ -370,9 +370,10 @@ Public Class frmAssiFileDialog
                     .Multiselect = False
                 End If
                 .Filter = BuildFilter(1)
-                .ShowDialog()
-                ' With Multiselect on, FileName holds only the first selected file.
-                strOpenFilename = .FileName.ToString()
+                If .ShowDialog() = DialogResult.OK Then
+                    ' With Multiselect on, FileName holds only the first selected file.
+                    strOpenFilename = .FileName.ToString()
+                End If
             End With
             If strOpenFilename <> "" Then
                 MsgBox(My.Resources.Texte.AssiFileDialogOpenFile & vbNewLine & strOpenFilename, MsgBoxStyle.Information, My.Resources.Texte.AssiFileDialogCaption)
@@ -392,8 +393,9 @@ Public Class frmAssiFileDialog
                 .DefaultExt = txtSaveExtension.Text
                 .FileName = txtSaveFilename.Text
                 .InitialDirectory = txtSaveFolder.Text
-                .ShowDialog()
-                strSaveFilename = .FileName.ToString()
+                If .ShowDialog() = DialogResult.OK Then
+                    strSaveFilename = .FileName.ToString()
+                End If
             End With
             If strSaveFilename <> "" Then
                 MsgBox(My.Resources.Texte.AssiFileDialogSaveFile & vbNewLine & strSaveFilename, MsgBoxStyle.Information, My.Resources.Texte.AssiFileDialogCaption)

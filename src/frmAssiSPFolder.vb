@@ -341,6 +341,7 @@ Public Class frmAssiSPFolder
             Me.lblIcon.Visible = False
             Me.lblPfad.Visible = False
             Me.txtPath.Visible = False
+            strAusgabe = ""
 
         Else
             ' Only a real folder produces output. strAusgabe is empty until one is picked.

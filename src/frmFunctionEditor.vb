@@ -126,14 +126,13 @@ Public Class frmFunctionEditor
 
         If chkOptionsOnlyProc.Checked = False Then
 
-            strAusgabe = IIf(chkOptionsStatic.Checked = True, "Static ", "")
-
             ' With scope Public, type Function, name Foo and return Long, this gives "Public
             ' Function Foo() As Long". Only this line falls back to "fnc_IhreFunction" for an
             ' empty name. The header and the labels use p_ProcName as it stands.
             strAusgabe = strAusgabe _
             & IIf(p_ProcStatic <> "", p_ProcAusgabe & " ", "") _
             & IIf(p_ProcGueltigkeit <> "", p_ProcGueltigkeit & " ", "") _
+            & IIf(chkOptionsStatic.Checked = True, "Static ", "") _
             & IIf(p_ProcArt <> "", p_ProcArt & " ", "") _
             & IIf(p_ProcName <> "", p_ProcName, "fnc_IhreFunction") _
             & "()" _

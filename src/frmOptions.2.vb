@@ -430,6 +430,7 @@ Partial Public Class frmOptions
             ' If a name is not found, TryCast gives Nothing and the next use of the control
             ' throws.
             cbo = TryCast(TableLayoutPanel3.Controls("cbo" & intZ.ToString), MTGCComboBox)
+            cbo.Items.Clear()
             cbo.Items.AddRange(mOptions)
 
             strTemp = ReadCCOptions(OptionsCodeContainer.Key, intZ)

@@ -204,7 +204,7 @@ Public Class frmTaskDialogAssi
         strMeldung &= "    Dim lngButtons   As Long" + vbCrLf
         strMeldung &= "    Dim lngIcons     As Long" + vbCrLf
         strMeldung &= "    Dim lngResult    As Long" + vbCrLf + vbCrLf
-        strMeldung &= "    " & "strTitel = """ & strTitel & """" & vbCrLf
+        strMeldung &= "    " & "strTitel = " & IIf(publicByteVariable = 0, """" & strTitel & """", strTitel) & vbCrLf
         strMeldung &= "    " & "strMain = " & strMain & vbCrLf
         strMeldung &= "    " & "strContent = " & strContent & vbCrLf
         strMeldung &= "    " & "lngButtons = " & strTaskDialogButtons & vbCrLf

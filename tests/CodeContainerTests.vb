@@ -145,8 +145,7 @@ Public Class CodeContainerTests
                                  f.ListCode.SelectedItem = "Hello"
                                  shown = Listed(f) & ":" & f.SyntaxEdit1.Text & ":" & Combo(f, "cboGroups1").Text
                              End Sub)
-        Assert.StartsWith("Hello:Public Sub Hello()" & vbCrLf & "    Debug.Print ""Hello""" & vbCrLf & "End Sub", shown)
-        Assert.EndsWith(":Tools", shown)
+        Assert.Equal("Hello:Public Sub Hello()" & vbCrLf & "    Debug.Print ""Hello""" & vbCrLf & "End Sub" & vbCrLf & ":Tools", shown)
     End Sub
 
     <Fact>

@@ -10,7 +10,6 @@ Public Class ColorFontAssiTests
                     f.opFont.Checked = True
                     f.btnNext.PerformClick()
                     f.chkFontBold.Checked = True
-                    f.cboDefault.Text = "12"
                     f.btnNext.PerformClick()
                     If action = "Copy" Then f.cmdCopy.PerformClick() Else f.btnInsert.PerformClick()
                 End Sub)
@@ -22,7 +21,7 @@ Public Class ColorFontAssiTests
             "   Dim strFontName             As String", "   Dim bolFontUnderline        As Boolean", "   Dim bolFontStrikeout        As Boolean",
             "   Dim bolFontItalic           As Boolean", "   Dim bolFontBold             As Boolean", "   Dim lngFontSize             As Long",
             "   Dim lngFontColor            As Long", "", "   With FontDlg", "       .FontDialogExtended = True", "       .DefFontBold = True",
-            "       .DefFontMin = 8", "       .DefFontMax = 72", "       .DefFontSize = 12", "       '.DefFontName = ""Arial"" ' Your default Fontname",
+            "       .DefFontMin = 8", "       .DefFontMax = 72", "       .DefFontSize = 10", "       '.DefFontName = ""Arial"" ' Your default Fontname",
             "       strFontName = .ShowFont", "       lngFontSize = .FontSize", "       lngFontColor = .FontColor", "       bolFontBold = .FontBold",
             "       bolFontItalic = .FontItalic", "       bolFontStrikeout = .FontStrikeOut", "       bolFontUnderline = .FontUnderline",
             "    End With", "End Sub"}), pane.Lines(1, pane.CountOfLines))

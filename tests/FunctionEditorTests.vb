@@ -13,12 +13,13 @@ Public Class FunctionEditorTests
                         f.txtFunctionName.Text = "fnc_Total"
                         f.opTypeFunction.PerformClick()
                         f.opValidityPublic.PerformClick()
+                        f.chkOptionsStatic.Checked = True
                         CType(f.Controls.Find("cboErgebnis", True)(0), ComboBox).SelectedIndex = 7
                         f.btnInsert.PerformClick()
                     End Sub)
                 Button(vbe, "DORVAFENTools2010_FunctionAssistent").Execute()
                 Dim code As String = vbe.ActiveCodePane.CodeModule.Text
-                Assert.Contains("End Sub" & vbCrLf & "Public Function fnc_Total() As Long" & vbCrLf & vbCrLf & "' ****", code)
+                Assert.Contains("End Sub" & vbCrLf & "Public Static Function fnc_Total() As Long" & vbCrLf & vbCrLf & "' ****", code)
                 Assert.Contains("' Created by       : Tester" & vbCrLf, code)
                 Assert.Contains("' Result           : Long" & vbCrLf, code)
                 Assert.Contains("strProcName = ""fnc_Total""" & vbCrLf & vbCrLf & "On Error Goto fnc_Total_Err" & vbCrLf, code)

@@ -1,4 +1,5 @@
-' Job 14: the options dialog from the toolbar saves on OK, not on Cancel, and the assistants read it.
+' Job 14: the options dialog from the toolbar saves on OK, not on Cancel, and the assistants read it;
+' the hotkey page lists each key once however often it is shown.
 Public Class OptionsTests
     Private Const Options As String = "Software\\DORVAFEN\\GalriRia\\Options"
 
@@ -12,6 +13,11 @@ Public Class OptionsTests
                                         Assert.True(f.pan1.Visible)
                                         ClickOn(f.chkFixedTitel)
                                         f.txtFixedTitel.Text = "My Title"
+                                        If Not ok Then
+                                            ClickOn(f.tglBtn6)
+                                            ClickOn(f.tglBtn6)
+                                            Assert.Equal(49, f.cbo1.Items.Count)
+                                        End If
                                         If ok Then f.btnOK.PerformClick() Else f.btnCancel.PerformClick()
                                     End Sub
                 Dim before = RegistryValues(Options)

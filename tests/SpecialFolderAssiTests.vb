@@ -6,6 +6,9 @@ Public Class SpecialFolderAssiTests
         WhenShown(Of GalriRia.frmAssiSPFolder)(
             Sub(f)
                 Dim folders = DirectCast(f.Controls.Find("cboFolders", True)(0), ComboBox)
+                folders.SelectedIndex = folders.FindStringExact("My Pictures")
+                folders.SelectedIndex = 0
+                f.btnInsert.PerformClick()
                 folders.SelectedIndex = folders.FindStringExact("Roaming")
                 f.btnInsert.PerformClick()
             End Sub)
@@ -14,6 +17,7 @@ Public Class SpecialFolderAssiTests
         Dim pane = vbe.ActiveCodePane.CodeModule
         Assert.Contains(String.Join(vbCrLf, {"' Created by DORVAFEN Tools 2010", "   Dim strPath As String", "   strPath = GetSpecialFolder(APPDATA)",
             "", "End Sub"}), pane.Lines(1, pane.CountOfLines))
+        Assert.DoesNotContain("MYPICTURES", pane.Lines(1, pane.CountOfLines))
         Dim bas = vbe.ActiveVBProject.VBComponents.Item("basSpecialFolder").CodeModule
         Assert.Equal(GalriRia.My.Resources.Resources.basSpecialFolder.Replace(vbCrLf, vbLf), bas.Lines(1, bas.CountOfLines).Replace(vbCrLf, vbLf))
     End Sub

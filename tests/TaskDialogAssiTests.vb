@@ -1,5 +1,5 @@
 ' Job 3: the TaskDialog assistant in Access inserts the TaskDialog call with a Select Case on the
-' result, and the module basTaskDialog once.
+' result (the title typed, then from the options' global variable), and the module basTaskDialog once.
 Public Class TaskDialogAssiTests
     <Fact>
     Public Sub InsertPutsTaskDialogCodeAndTheModuleOnce()
@@ -17,6 +17,12 @@ Public Class TaskDialogAssiTests
                                  f.btnInsert.PerformClick()
                              End Sub
                 For i As Integer = 1 To 2
+                    If i = 2 Then
+                        Using key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\\DORVAFEN\\GalriRia\\Options")
+                            key.SetValue("UseGlobalVariable", "1")
+                            key.SetValue("GlobalVariable", "gTitle")
+                        End Using
+                    End If
                     WhenShown(Of GalriRia.frmTaskDialogAssi)(insert)
                     Button(vbe, "DORVAFENTools2010_TaskDialogAssistent").Execute()
                 Next
@@ -26,6 +32,7 @@ Public Class TaskDialogAssiTests
                     "    lngButtons = TDCBF_YES_BUTTON OR TDCBF_NO_BUTTON", "    lngIcons = TD_WARNING_ICON", "",
                     "    TaskDialog 0, 0, StrPtr(strTitel), StrPtr(strMain), StrPtr(strContent), lngButtons, lngIcons, lngResult",
                     "    Select Case lngResult ", "", "       Case vbYes", "", "       Case vbNo", "", "    End Select "}), code)
+                Assert.Contains("    strTitel = gTitle" & vbCrLf, code)
                 Dim modules = vbe.ActiveVBProject.VBComponents.Cast(Of Microsoft.Vbe.Interop.VBComponent)().Where(Function(c) c.Name = "basTaskDialog").ToList()
                 Assert.Single(modules)
                 Assert.Equal(GalriRia.My.Resources.Resources.basTaskDialog, modules(0).CodeModule.Text)
