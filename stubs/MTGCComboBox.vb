@@ -1,6 +1,7 @@
-' Stand-in for the multi-column combo box MTGCComboBox and its item MTGCComboBoxItem: a plain
-' ComboBox of items with four columns that shows the first one. The designers' look-and-feel
-' properties are accepted and have no effect.
+' Stand-in for the multi-column combo box MTGCComboBox and its item MTGCComboBoxItem: a
+' ComboBox of items with four columns. The box shows the first column; its drop-down list shows
+' the first ColumnNum columns side by side, each as wide as ColumnWidth ("250;210;0") gives, a
+' width of 0 hiding the column. The other look-and-feel properties are accepted and have no effect.
 Public Class MTGCComboBox
     Inherits ComboBox
 
@@ -38,7 +39,6 @@ Public Class MTGCComboBox
     Public Property LoadingType As CaricamentoCombo
     Public Property ManagingFastMouseMoving As Boolean
     Public Property ManagingFastMouseMovingInterval As Integer
-    Public Shadows Property DrawMode As DrawMode
 
     Public Shadows Property DropDownStyle As CustomDropDownStyle
         Get
@@ -49,6 +49,27 @@ Public Class MTGCComboBox
             MyBase.DropDownStyle = If(value = CustomDropDownStyle.DropDownList, ComboBoxStyle.DropDownList, ComboBoxStyle.DropDown)
         End Set
     End Property
+
+    Protected Overrides Sub OnDrawItem(ByVal e As DrawItemEventArgs)
+        e.DrawBackground()
+        If e.Index >= 0 Then
+            Dim item = TryCast(Items(e.Index), MTGCComboBoxItem)
+            Dim columns As String() = If(item Is Nothing, {Items(e.Index).ToString()}, {item.col1, item.col2, item.col3, item.col4})
+            Dim widths As String() = If(ColumnWidth, "").Split(";"c)
+            Dim x As Integer = e.Bounds.X
+            For i As Integer = 0 To Math.Min(ColumnNum, columns.Length) - 1
+                Dim width As Integer = If(i < widths.Length, CInt(Val(widths(i))), 0)
+                If (e.State And DrawItemState.ComboBoxEdit) <> 0 Then width = e.Bounds.Width
+                If width > 0 Then
+                    TextRenderer.DrawText(e.Graphics, columns(i), e.Font, New Rectangle(x, e.Bounds.Y, width, e.Bounds.Height), e.ForeColor, TextFormatFlags.EndEllipsis)
+                    x += width
+                End If
+                If (e.State And DrawItemState.ComboBoxEdit) <> 0 Then Exit For
+            Next
+        End If
+        e.DrawFocusRectangle()
+        MyBase.OnDrawItem(e)
+    End Sub
 
     ''' <summary>Selects and shows the item whose first column is the value; otherwise the value is typed into the box.</summary>
     Public Shadows Property SelectedText As String

@@ -1,4 +1,4 @@
-' Jobs 1 and 15: the add-in's toolbar and menu in the Access and the Excel editor, in English and
+' Jobs 1 and 15: the add-in's toolbar and menu in the Access, Excel and Word editor, in English and
 ' German, released on shutdown.
 Public Class StartTests
     Private ReadOnly AccessItems As String() = {"Code Container", "Add to Code Container", "MsgBox Assistant", "Query String Builder",
@@ -22,11 +22,13 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub ExcelMenuLacksTheAccessOnlyItems()
+    Public Sub ExcelAndWordMenusLackTheAccessOnlyItems()
         WithRegistryValue("Software\\DORVAFEN\\GalriRia\\Start", "Language", "0",
             Sub()
-                Dim vbe = Start("demo.xlsm")
-                Assert.Equal(AccessItems.Except({"Query String Builder", "Domain Function Assistant", "TaskDialog Assistant"}), MenuCaptions(vbe))
+                For Each file In {"demo.xlsm", "demo.docm"}
+                    Dim vbe = Start(file)
+                    Assert.Equal(AccessItems.Except({"Query String Builder", "Domain Function Assistant", "TaskDialog Assistant"}), MenuCaptions(vbe))
+                Next
             End Sub)
     End Sub
 

@@ -17,12 +17,10 @@ Public Class TaskDialogAssiTests
                                  f.btnInsert.PerformClick()
                              End Sub
                 For i As Integer = 1 To 2
-                    If i = 2 Then
-                        Using key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\\DORVAFEN\\GalriRia\\Options")
-                            key.SetValue("UseGlobalVariable", "1")
-                            key.SetValue("GlobalVariable", "gTitle")
-                        End Using
-                    End If
+                    Using key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\\DORVAFEN\\GalriRia\\Options")
+                        key.SetValue("UseGlobalVariable", If(i = 1, "0", "1"))
+                        key.SetValue("GlobalVariable", "gTitle")
+                    End Using
                     WhenShown(Of GalriRia.frmTaskDialogAssi)(insert)
                     Button(vbe, "DORVAFENTools2010_TaskDialogAssistent").Execute()
                 Next
