@@ -220,7 +220,7 @@ Partial Public Class frmOptions
                 pan6.Visible = True
                 pan6.Dock = DockStyle.Fill
                 ' Runs on every call with 6, including a repeat click on the already active page,
-                ' so the sixth page's lists are filled again each time it is shown.
+                ' so the sixth page's lists are cleared and filled again each time it is shown.
                 FillBoxes()
         End Select
     End Sub
