@@ -1,6 +1,7 @@
 ' The start: does the VBA editor's part and no more. Opens the stand-in Access (a file ending in
-' .mdb or .accdb), Word (.doc, .docx or .docm) or Excel with the file, a VBA project named after it with one standard module,
-' connects the add-in, runs the editor window, and on close disconnects the add-in.
+' .mdb or .accdb), Word (.doc, .docx or .docm) or Excel with the file, a VBA project named after
+' it with one standard module, connects the add-in, runs the editor window, and on close
+' disconnects the add-in.
 Imports Extensibility
 Imports Microsoft.Vbe.Interop
 
@@ -22,8 +23,9 @@ Public Module Program
     ''' <summary>The editor of the host program that opened the file.</summary>
     Public Function Open(ByVal fileName As String) As VBE
         Dim fullName As String = IO.Path.GetFullPath(fileName)
-        Dim isAccess As Boolean = {".mdb", ".accdb"}.Contains(IO.Path.GetExtension(fullName).ToLowerInvariant())
-        Dim isWord As Boolean = {".doc", ".docx", ".docm"}.Contains(IO.Path.GetExtension(fullName).ToLowerInvariant())
+        Dim extension As String = IO.Path.GetExtension(fullName).ToLowerInvariant()
+        Dim isAccess As Boolean = {".mdb", ".accdb"}.Contains(extension)
+        Dim isWord As Boolean = {".doc", ".docx", ".docm"}.Contains(extension)
         Dim vbe As New VBE(If(isAccess, "Microsoft Access", If(isWord, "Microsoft Word", "Microsoft Excel")))
         If isAccess Then
             If Not IO.File.Exists(fullName) Then

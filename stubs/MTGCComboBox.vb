@@ -56,15 +56,15 @@ Public Class MTGCComboBox
             Dim item = TryCast(Items(e.Index), MTGCComboBoxItem)
             Dim columns As String() = If(item Is Nothing, {Items(e.Index).ToString()}, {item.col1, item.col2, item.col3, item.col4})
             Dim widths As String() = If(ColumnWidth, "").Split(";"c)
+            ' The box itself (not the list) shows the first column across its whole width.
+            Dim inBox As Boolean = (e.State And DrawItemState.ComboBoxEdit) <> 0
             Dim x As Integer = e.Bounds.X
-            For i As Integer = 0 To Math.Min(ColumnNum, columns.Length) - 1
-                Dim width As Integer = If(i < widths.Length, CInt(Val(widths(i))), 0)
-                If (e.State And DrawItemState.ComboBoxEdit) <> 0 Then width = e.Bounds.Width
+            For i As Integer = 0 To If(inBox, 1, Math.Min(ColumnNum, columns.Length)) - 1
+                Dim width As Integer = If(inBox, e.Bounds.Width, If(i < widths.Length, CInt(Val(widths(i))), 0))
                 If width > 0 Then
                     TextRenderer.DrawText(e.Graphics, columns(i), e.Font, New Rectangle(x, e.Bounds.Y, width, e.Bounds.Height), e.ForeColor, TextFormatFlags.EndEllipsis)
                     x += width
                 End If
-                If (e.State And DrawItemState.ComboBoxEdit) <> 0 Then Exit For
             Next
         End If
         e.DrawFocusRectangle()

@@ -13,12 +13,14 @@ Public Class OptionsTests
                                         Assert.True(f.pan1.Visible)
                                         ClickOn(f.chkFixedTitel)
                                         f.txtFixedTitel.Text = "My Title"
-                                        If Not ok Then
+                                        If ok Then
+                                            f.btnOK.PerformClick()
+                                        Else
                                             ClickOn(f.tglBtn6)
                                             ClickOn(f.tglBtn6)
                                             Assert.Equal(49, f.cbo1.Items.Count)
+                                            f.btnCancel.PerformClick()
                                         End If
-                                        If ok Then f.btnOK.PerformClick() Else f.btnCancel.PerformClick()
                                     End Sub
                 Dim before = RegistryValues(Options)
                 WhenShown(Of GalriRia.frmOptions)(Sub(f) setFixedTitle(f, False))

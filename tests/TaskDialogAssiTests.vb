@@ -1,9 +1,11 @@
 ' Job 3: the TaskDialog assistant in Access inserts the TaskDialog call with a Select Case on the
 ' result (the title typed, then from the options' global variable), and the module basTaskDialog once.
 Public Class TaskDialogAssiTests
+    Private Const Options As String = "Software\\DORVAFEN\\GalriRia\\Options"
+
     <Fact>
     Public Sub InsertPutsTaskDialogCodeAndTheModuleOnce()
-        WithRegistryKept("Software\\DORVAFEN\\GalriRia\\Options",
+        WithRegistryKept(Options,
             Sub()
                 Dim vbe = Start("demo.mdb")
                 Dim insert = Sub(f As GalriRia.frmTaskDialogAssi)
@@ -17,7 +19,7 @@ Public Class TaskDialogAssiTests
                                  f.btnInsert.PerformClick()
                              End Sub
                 For i As Integer = 1 To 2
-                    Using key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\\DORVAFEN\\GalriRia\\Options")
+                    Using key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(Options)
                         key.SetValue("UseGlobalVariable", If(i = 1, "0", "1"))
                         key.SetValue("GlobalVariable", "gTitle")
                     End Using
