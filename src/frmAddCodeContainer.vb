@@ -105,9 +105,9 @@ Public Class frmAddCodeContainer
 
         strMySQL = "SELECT * "
         strMySQL += "FROM tbl_UserCode "
-        ' Quotes are doubled so the description stays inside the SQL literal. Because LIKE is
-        ' used, any * or ? in it acts as a pattern.
-        strMySQL &= "WHERE strDescription LIKE ('" & Replace(strSuche, "'", "''") & "') "
+        ' Quotes are doubled so the description stays inside the SQL literal. It is compared as
+        ' it stands, so a * or ? in it is no pattern.
+        strMySQL &= "WHERE strDescription = ('" & Replace(strSuche, "'", "''") & "') "
 
 
         strMyENG = New Microsoft.Office.Interop.Access.Dao.DBEngine
@@ -170,7 +170,7 @@ Public Class frmAddCodeContainer
         If byteUpdate = 1 Then
             strMySQL = "SELECT * "
             strMySQL += "FROM tbl_UserCode "
-            strMySQL &= "WHERE strDescription LIKE ('" & Replace(strSuche, "'", "''") & "') "
+            strMySQL &= "WHERE strDescription = ('" & Replace(strSuche, "'", "''") & "') "
             ' Type 2 opens an updatable dynaset. Only the first matching row is edited.
             strMyREC = strMyDB.OpenRecordset(strMySQL, 2)
             With strMyREC
@@ -197,7 +197,7 @@ Public Class frmAddCodeContainer
         ElseIf byteUpdate = 3 Then
             strMySQL = "SELECT * "
             strMySQL += "FROM tbl_UserCode "
-            strMySQL &= "WHERE strDescription LIKE ('" & Replace(strSuche, "'", "''") & "') "
+            strMySQL &= "WHERE strDescription = ('" & Replace(strSuche, "'", "''") & "') "
             strMyREC = strMyDB.OpenRecordset(strMySQL, 2)
             With strMyREC
                 ' Removes only the current record, which is the first match.
@@ -205,6 +205,17 @@ Public Class frmAddCodeContainer
             End With
             MsgBox(My.Resources.Texte.AssiCodeContainer_Geloescht, MsgBoxStyle.OkOnly Or MsgBoxStyle.Information, "Code Container")
         End If
+        ' Errors while closing are swallowed, as in fnc_Dlookup.
+        Try
+            strMyWS = Nothing
+            strMyENG = Nothing
+            strMyREC.Close()
+            strMyREC = Nothing
+            strMyDB.Close()
+            strMyDB = Nothing
+        Catch ex As Exception
+
+        End Try
         fnc_Update = True
     End Function
 

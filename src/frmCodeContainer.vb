@@ -99,7 +99,8 @@ Public Class frmCodeContainer
         Dim varGroup As String = ""
         Dim vareCode As String = ""
         Dim varSID As String = ""
-        strSuche = ListCode.SelectedItem.ToString
+        ' Clearing the list raises this with no item selected, which gives "".
+        strSuche = "" & ListCode.SelectedItem
         If strSuche = "" Then Exit Sub
         Me.txtDescription.Text = strSuche
         vareCode = fnc_Dlookup(strSuche, varGroup, varSID)
@@ -216,8 +217,12 @@ Public Class frmCodeContainer
         Dim strSuche As String = ""
         If isTextOK(Me.txtSearch.Text) Then
             strSuche = Me.txtSearch.Text
-            'Anfühungszeichen oder Apostroph escapen
-            strSuche = Replace(strSuche, """", """""")
+            ' The LIKE wildcards [ * ? # go in brackets so they match themselves, and apostrophes
+            ' are doubled for the SQL literal.
+            strSuche = Replace(strSuche, "[", "[[]")
+            strSuche = Replace(strSuche, "*", "[*]")
+            strSuche = Replace(strSuche, "?", "[?]")
+            strSuche = Replace(strSuche, "#", "[#]")
             strSuche = Replace(strSuche, "'", "''")
         Else
             FillFullList()
@@ -283,7 +288,7 @@ Public Class frmCodeContainer
         strSQL = "SELECT * "
         strSQL += "FROM tbl_UserCode "
         ' Single quotes are doubled so a description such as it's stays inside the SQL literal.
-        strSQL += "WHERE strDescription LIKE ('" & Replace(strSuche, "'", "''") & "') "
+        strSQL += "WHERE strDescription = ('" & Replace(strSuche, "'", "''") & "') "
 
         ' Each database method creates its own engine and opens the file shared and writable. It
         ' closes the file before returning, so no connection is kept between calls.
@@ -390,8 +395,8 @@ Public Class frmCodeContainer
     End Function
     ''' <summary>
     ''' byteUpdate picks the action: 1 edits, 2 adds, 3 deletes. Edit and delete act on the first
-    ''' row whose strDescription matches strSuche. Any other value opens and closes the database
-    ''' without a change. The result is True in every case.
+    ''' row whose strDescription is strSuche; delete does nothing when there is none. Any other
+    ''' value opens and closes the database without a change. The result is True in every case.
     ''' </summary>
     Public Function fnc_Update(ByVal strSuche As String, ByVal memCode As String, ByVal strGroup As String, ByVal byteUpdate As Byte, ByVal strSID As String) As Boolean
         Dim strPath As String = ""
@@ -417,7 +422,7 @@ Public Class frmCodeContainer
         If byteUpdate = 1 Then
             strSQL = "SELECT * "
             strSQL += "FROM tbl_UserCode "
-            strSQL += "WHERE strDescription LIKE ('" & Replace(strSuche, "'", "''") & "') "
+            strSQL += "WHERE strDescription = ('" & Replace(strSuche, "'", "''") & "') "
 
             ' A dynaset is opened because Edit, AddNew and Delete need an updatable recordset. The
             ' read-only lookups use snapshots.
@@ -468,17 +473,18 @@ Public Class frmCodeContainer
             ''DELETE
             strSQL = "SELECT * "
             strSQL += "FROM tbl_UserCode "
-            strSQL += "WHERE strDescription LIKE ('" & Replace(strSuche, "'", "''") & "') "
+            strSQL += "WHERE strDescription = ('" & Replace(strSuche, "'", "''") & "') "
 
 
             rst = dbs.OpenRecordset(strSQL, Microsoft.Office.Interop.Access.Dao.RecordsetTypeEnum.dbOpenDynaset)
 
             With rst
-                ' Only the current record is deleted, which is the first match of the LIKE clause.
-                .Delete()
+                ' Only the current record is deleted, the first row with this description.
+                If Not .EOF Then
+                    .Delete()
+                    MsgBox(My.Resources.Texte.AssiCodeContainer_Geloescht, vbInformation, "Code Container")
+                End If
             End With
-
-            MsgBox(My.Resources.Texte.AssiCodeContainer_Geloescht, vbInformation, "Code Container")
         End If
         Try
             wksO = Nothing
@@ -605,9 +611,9 @@ Public Class frmCodeContainer
 
     End Sub
     ''' <summary>
-    ''' strSuche goes into the SQL as given, so the caller must double quotes first, as
-    ''' txtSearch_TextChanged does. The asterisks are Access LIKE wildcards, so "abc" matches any
-    ''' description containing abc.
+    ''' strSuche goes into the SQL as given, so the caller must bracket the wildcards and double the
+    ''' apostrophes first, as txtSearch_TextChanged does. The asterisks are Access LIKE wildcards, so
+    ''' "abc" matches any description containing abc.
     ''' </summary>
     Public Sub FillSelList(ByVal strSuche As String)
         Me.ListCode.Items.Clear()
@@ -708,7 +714,7 @@ Public Class frmCodeContainer
         strSQL = "SELECT tbl_UserCode.strGroup, tbl_UserCode.strDescription "
         strSQL += "FROM tbl_UserCode "
         strSQL += "GROUP BY tbl_UserCode.strGroup, tbl_UserCode.strDescription "
-        strSQL += "HAVING strGroup LIKE ('" & Replace(strSuche, "'", "''") & "') "
+        strSQL += "HAVING strGroup = ('" & Replace(strSuche, "'", "''") & "') "
         strSQL += "ORDER BY tbl_UserCode.strDescription; "
 
         Dim dbsO As New Microsoft.Office.Interop.Access.Dao.DBEngine

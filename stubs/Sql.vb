@@ -22,7 +22,8 @@ Friend Class AccessSql
 
     ''' <summary>Carries Access SQL over to SQLite: COUNTER is an auto-numbered key, MEMO a long text,
     ''' text columns compare and sort without case, #MM/dd/yyyy# is a date literal, and with
-    ''' accessWildcards LIKE patterns take * and ?. String literals stay as written.</summary>
+    ''' accessWildcards LIKE patterns take * and ?, and [c] is the plain character c. String
+    ''' literals stay as written.</summary>
     Friend Shared Function Translate(ByVal sql As String, Optional ByVal accessWildcards As Boolean = True) As String
         Dim parts As String() = Regex.Split(sql, "('(?:[^']|'')*')")
         For i As Integer = 0 To parts.Length - 1 Step 2
@@ -36,10 +37,18 @@ Friend Class AccessSql
         If accessWildcards Then
             ' SQLite's own wildcards % and _ are plain characters in Access: they are escaped.
             sql = Regex.Replace(sql, "(\bLIKE\s*)(\(\s*)?'((?:[^']|'')*)'(\s*\))?",
-                                Function(m) m.Groups(1).Value & m.Groups(2).Value & "'" & Regex.Replace(m.Groups(3).Value, "[\\%_]", "\$0").Replace("*", "%").Replace("?", "_") & "'" &
+                                Function(m) m.Groups(1).Value & m.Groups(2).Value & "'" & Regex.Replace(m.Groups(3).Value, "\[(.)\]|[\\%_*?]", AddressOf LikeCharacter) & "'" &
                                             m.Groups(4).Value & If(m.Groups(2).Success AndAlso Not m.Groups(4).Success, "", " ESCAPE '\'"), RegexOptions.IgnoreCase)
         End If
         Return sql
+    End Function
+
+    ''' <summary>An Access LIKE wildcard or [c] in SQLite's form.</summary>
+    Private Shared Function LikeCharacter(ByVal m As Match) As String
+        Dim c As String = If(m.Groups(1).Success, m.Groups(1).Value, m.Value)
+        If Not m.Groups(1).Success AndAlso c = "*" Then Return "%"
+        If Not m.Groups(1).Success AndAlso c = "?" Then Return "_"
+        Return If("\%_".Contains(c), "\" & c, c)
     End Function
 
     Friend Shared Function Command(ByVal connection As SqliteConnection, ByVal sql As String, ByVal ParamArray values() As Object) As SqliteCommand

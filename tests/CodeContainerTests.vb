@@ -75,6 +75,8 @@ Public Class CodeContainerTests
                 f.btnSave.PerformClick()
                 f.ListCode.SelectedItem = "Greeting"
                 f.btnDelete.PerformClick()
+                f.txtDescription.Text = "Greeting"
+                f.btnDelete.PerformClick()
                 seen.Add(Listed(f))
                 Clipboard.SetText("Beep")
                 f.btnCodefromClipboard.PerformClick()
@@ -84,7 +86,7 @@ Public Class CodeContainerTests
             End Sub)
         Assert.Equal({"Debug.Print 1/(No group)", Texte.cboNoneKey, "Counter", "Beep"}, seen)
         Assert.Equal({Texte.AssiCodeContainer_Gespeichert, Texte.AssiCodeContainer_Gespeichert, Texte.cboIDSchonVorhanden.Replace("\n", vbCrLf),
-                      Texte.AssiCodeContainer_Geaendert, Texte.AssiCodeContainer_DelDS, Texte.AssiCodeContainer_Geloescht}, messages)
+                      Texte.AssiCodeContainer_Geaendert, Texte.AssiCodeContainer_DelDS, Texte.AssiCodeContainer_Geloescht, Texte.AssiCodeContainer_DelDS}, messages)
         Assert.Equal("Debug.Print 2", Clipboard.GetText())
         InCodeContainer(vbe, Sub(f)
                                  f.ListCode.SelectedItem = "Counter"
@@ -106,8 +108,15 @@ Public Class CodeContainerTests
                 f.chkSearchAlsoInCode.Checked = False
                 f.txtSearch.Text = "mem"
                 found.Add(Listed(f))
+                ' Wildcards and brackets in a description or the search are plain characters.
+                Save(f, "2 by 3", "Debug.Print 23", Nothing)
+                Save(f, "2*3", "Debug.Print 6", Nothing)
+                f.txtSearch.Text = "2*3"
+                found.Add(Listed(f))
+                f.ListCode.SelectedItem = "2*3"
+                found.Add(f.SyntaxEdit1.Text)
             End Sub)
-        Assert.Equal({"beep|Memo box", "Memo box"}, found)
+        Assert.Equal({"beep|Memo box", "Memo box", "2*3", "Debug.Print 6"}, found)
     End Sub
 
     <Fact>
@@ -140,12 +149,19 @@ Public Class CodeContainerTests
                                                                 f.btnSave.PerformClick()
                                                             End Sub)
                 Button(vbe, "DORVAFENTools2010_CodeContainerAdd").Execute()
+                ' A description with a wildcard is a new snippet, not the one it matches as a pattern.
+                WhenShown(Of GalriRia.frmAddCodeContainer)(Sub(f)
+                                                                f.txtDescription.Text = "H*"
+                                                                f.SyntaxEdit1.Text = "Beep"
+                                                                f.btnSave.PerformClick()
+                                                            End Sub)
+                Button(vbe, "DORVAFENTools2010_CodeContainerAdd").Execute()
             End Sub)
         InCodeContainer(vbe, Sub(f)
                                  f.ListCode.SelectedItem = "Hello"
                                  shown = Listed(f) & ":" & f.SyntaxEdit1.Text & ":" & Combo(f, "cboGroups1").Text
                              End Sub)
-        Assert.Equal("Hello:Public Sub Hello()" & vbCrLf & "    Debug.Print ""Hello""" & vbCrLf & "End Sub" & vbCrLf & ":Tools", shown)
+        Assert.Equal("H*|Hello:Public Sub Hello()" & vbCrLf & "    Debug.Print ""Hello""" & vbCrLf & "End Sub" & vbCrLf & ":Tools", shown)
     End Sub
 
     <Fact>
