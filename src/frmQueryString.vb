@@ -139,9 +139,11 @@ Public Class frmQueryString
             MsgBox(My.Resources.Texte.AssiQueryStringBuilderCannotReadSQL, MsgBoxStyle.Critical, My.Resources.Texte.AssiQueryStringBuilderCaption)
             fnc_HoleSQLText = False
         Else
-            ' Double quotes become apostrophes so they cannot end the generated string literal.
-            ' For example, WHERE x="a" becomes WHERE x='a'.
-            strAllText = Replace(strAllText, Chr(34), "'")
+            ' Double quotes are doubled so they cannot end the generated string literal. For
+            ' example, WHERE x="a" becomes WHERE x=""a"", which VBA reads back as WHERE x="a".
+            strAllText = Replace(strAllText, Chr(34), Chr(34) & Chr(34))
+            ' Text without a closing line break gets one, so its last line is kept below.
+            If Strings.Right(strAllText, 2) <> vbCrLf Then strAllText = strAllText & vbCrLf
             strAllText = strDeklaration & " = " & Chr(34) & strAllText
             ' Each line feed becomes the opening quote of the next line. Then each carriage return
             ' closes the current line with a space, so words stay apart, and starts a strSQL =
@@ -217,8 +219,8 @@ Public Class frmQueryString
 
         Dim strSQLStart As String = "SELECT * "
         strSQLStart = strSQLStart & "FROM tbl_UserCode "
-        ' Apostrophes in the search text are doubled so they stay inside the LIKE literal.
-        strSQLStart = strSQLStart & "WHERE strDescription LIKE ('" & Replace(strSuche, "'", "''") & "') "
+        ' Apostrophes in the search text are doubled so they stay inside the literal.
+        strSQLStart = strSQLStart & "WHERE strDescription = ('" & Replace(strSuche, "'", "''") & "') "
 
         Dim conDB As New ADODB.Connection
         Dim rstDB As New ADODB.Recordset
