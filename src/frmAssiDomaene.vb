@@ -33,6 +33,7 @@ Public Class frmAssiDomaene
         Dim linePoint2 As New Point(Me.Width, Panel2.Height - 1)
         g = Panel2.CreateGraphics
         g.DrawLine(myPen, linePoint1, linePoint2)
+        g.Dispose()
 
         Dim linePoint3 As New Point(0, 0)
         Dim linePoint4 As New Point(Me.Width, 0)
@@ -99,7 +100,16 @@ Public Class frmAssiDomaene
             ' SpeichereWerte must run first because CreateKriterium_ reads the p_ arrays it fills,
             ' not the controls.
             SpeichereWerte()
-            CreateFunction_()
+            ' A criterion on a field that is no column of the source, or with text that is no
+            ' date on a date field, cannot be built: the error is shown and page 2 stays.
+            Try
+                CreateFunction_()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly, My.Resources.Texte.AssiDomaenenEditorCaption)
+                iAktPage = iAktPage - 1
+                Setpage()
+                Exit Sub
+            End Try
         End If
 
         Setpage()
@@ -250,7 +260,7 @@ Public Class frmAssiDomaene
     End Sub
     ''' <summary>
     ''' Builds the whole criteria argument, including its outer double quotes. Rows with an empty
-    ''' field or operator are skipped, and row 0 gets no And/Or connector. Example: row 0 Name =
+    ''' field or operator are skipped, and the first row used gets no And/Or connector. Example: row 0 Name =
     ''' Smith on a text field and row 1 And Qty &gt; 5 on a numeric field give "[Name] = 'Smith' And
     ''' [Qty] &gt; 5". With no usable row the result is just two quote characters.
     ''' </summary>
@@ -266,15 +276,15 @@ Public Class frmAssiDomaene
         End If
         i = 1
         If Not p_strDME_Feld(i) = "" AndAlso Not p_strDME_Operator(i) = "" Then
-            varKriterium = varKriterium & " " & p_strDME_OrAnd(i) & " [" & p_strDME_Feld(i) & "] " & p_strDME_Operator(i) & " " & CreateAusdruck_(public_ObjektName, p_strDME_Feld(i), p_strDME_Ausdruck(i))
+            varKriterium = varKriterium & IIf(varKriterium = q, "[", " " & p_strDME_OrAnd(i) & " [") & p_strDME_Feld(i) & "] " & p_strDME_Operator(i) & " " & CreateAusdruck_(public_ObjektName, p_strDME_Feld(i), p_strDME_Ausdruck(i))
         End If
         i = 2
         If Not p_strDME_Feld(i) = "" AndAlso Not p_strDME_Operator(i) = "" Then
-            varKriterium = varKriterium & " " & p_strDME_OrAnd(i) & " [" & p_strDME_Feld(i) & "] " & p_strDME_Operator(i) & " " & CreateAusdruck_(public_ObjektName, p_strDME_Feld(i), p_strDME_Ausdruck(i))
+            varKriterium = varKriterium & IIf(varKriterium = q, "[", " " & p_strDME_OrAnd(i) & " [") & p_strDME_Feld(i) & "] " & p_strDME_Operator(i) & " " & CreateAusdruck_(public_ObjektName, p_strDME_Feld(i), p_strDME_Ausdruck(i))
         End If
         i = 3
         If Not p_strDME_Feld(i) = "" AndAlso Not p_strDME_Operator(i) = "" Then
-            varKriterium = varKriterium & " " & p_strDME_OrAnd(i) & " [" & p_strDME_Feld(i) & "] " & p_strDME_Operator(i) & " " & CreateAusdruck_(public_ObjektName, p_strDME_Feld(i), p_strDME_Ausdruck(i))
+            varKriterium = varKriterium & IIf(varKriterium = q, "[", " " & p_strDME_OrAnd(i) & " [") & p_strDME_Feld(i) & "] " & p_strDME_Operator(i) & " " & CreateAusdruck_(public_ObjektName, p_strDME_Feld(i), p_strDME_Ausdruck(i))
         End If
 
         varKriterium = varKriterium & q
@@ -297,7 +307,7 @@ Public Class frmAssiDomaene
                 Case 7, 133, 134, 135
                     If isTextOK(Ausdruck_Name) Then
                         ' CDate parses with the current culture and throws on text it cannot read.
-                        ' Nothing in this method catches that.
+                        ' btnNext_Click catches that and shows the error.
                         tmpAusdruck = tmpAusdruck & "#" & CreateDatumSQL_(CDate("" & Ausdruck_Name)) & "#"
                     Else
                         ' An empty expression on a date field yields this fixed placeholder
@@ -502,8 +512,8 @@ Public Class frmAssiDomaene
 
     ''' <summary>
     ''' Opens the source a second time on every call, once per criterion row, only to read one
-    ''' column's type. Fields(Field_Name) throws if the name is not a column, and there is no
-    ''' handler here.
+    ''' column's type. Fields(Field_Name) throws if the name is not a column; the recordset is
+    ''' closed all the same, and btnNext_Click shows the error.
     ''' </summary>
     Public Function TypeInQuelle_(ByVal Quelle_Name As String, ByVal Field_Name As String) As Integer
         Dim Cmd As ADODB.Command
@@ -514,10 +524,13 @@ Public Class frmAssiDomaene
         Cmd.CommandText = "SELECT * FROM [" & public_ObjektName & "] "
         Cmd.ActiveConnection = accessApplication.CurrentProject.Connection
         rst.Open(Cmd, CursorType:=ADODB.CursorTypeEnum.adOpenStatic, LockType:=ADODB.LockTypeEnum.adLockReadOnly)
-        fld = rst.Fields(Field_Name)
-        Dim tmpTypeInQuelle As Integer = CInt(fld.Type)
-        rst.Close()
-        Return tmpTypeInQuelle
+        Try
+            fld = rst.Fields(Field_Name)
+            Dim tmpTypeInQuelle As Integer = CInt(fld.Type)
+            Return tmpTypeInQuelle
+        Finally
+            rst.Close()
+        End Try
 
     End Function
 

@@ -221,6 +221,8 @@ Public Class frmRecordsetEditor
             txtSQL.Visible = False
             lblSQL.Visible = False
             lblSQL1.Visible = False
+            ' The placeholder of SQL mode names no source; a table or query must be chosen again.
+            public_Objekt = ""
         End If
 
     End Sub
@@ -652,7 +654,9 @@ Public Class frmRecordsetEditor
             public_Fields = public_Fields & vbNewLine
         End Try
 
-        ' rst.Close raises when the open above failed, and the empty Catch covers that.
+        ' The connection opened for an external file is closed, and rst with it. rst.Close raises
+        ' on a closed recordset, as when the open above failed, and the empty Catch covers that.
+        If bolExtern Then cnn.Close()
         Try
             rst.Close()
             rst = Nothing

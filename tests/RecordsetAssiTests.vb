@@ -1,5 +1,6 @@
 ' Job 7: the recordset assistant in Access builds the DAO and the ADO loop with the real field names
-' of a table of the current database and of a table of an external file from the recent-files list.
+' of a table of the current database and of a table of an external file from the recent-files list;
+' leaving SQL mode without a table or query builds no code.
 Public Class RecordsetAssiTests
     Private Const Mru As String = "Software\\DORVAFEN\\DORVAFENTools2010\\MRU"
 
@@ -41,5 +42,22 @@ Public Class RecordsetAssiTests
         Assert.Contains(String.Join(vbCrLf, {"    Set dbs = Workspaces(0).OpenDatabase(""" & external & """)", "    Set rst = dbs.OpenRecordset(""Articles"" , dbOpenDynaset)", "",
             "    Do While Not rst.EOF", "        Debug.Print rst.Fields(""ArtNo"")", "        Debug.Print rst.Fields(""Price"")", "        rst.MoveNext"}), externalDao)
         Assert.Contains(externalDao.TrimEnd(), vbe.ActiveCodePane.CodeModule.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LeavingSqlModeWithoutASourceBuildsNoCode()
+        Dim vbe = Start("demo.mdb")
+        FillDemoDatabase(vbe.ActiveVBProject.FileName)
+        Dim code As String = Nothing
+        WhenShown(Of GalriRia.frmRecordsetEditor)(
+            Sub(f)
+                ClickOn(f.chkUseSQL)
+                ClickOn(f.chkUseSQL)
+                f.txtRST.Text = "rs"
+                code = f.SyntaxEdit1.Text
+                f.Close()
+            End Sub)
+        Assert.Empty(AnswerMessageBoxes(Sub() Button(vbe, "DORVAFENTools2010_Recordset").Execute()))
+        Assert.Equal("", code)
     End Sub
 End Class
