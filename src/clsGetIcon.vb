@@ -5,8 +5,9 @@
 Public Class clsGetIcon
     Private Const SHGFI_ICON As Integer = &H100
 
-    Public Declare Function SHGetSpecialFolderLocation Lib "Shell32.dll" (ByVal hwndOwner As IntPtr, ByVal nFolder As Integer, ByRef pidl As Integer) As Integer
-    Public Declare Auto Function SHGetFileInfoPidl Lib "shell32.dll" Alias "SHGetFileInfoA" (ByVal Pidl As Integer, ByVal FileAttributes As UInteger, ByRef fib As SHFILEINFO, ByVal FileInfo As UInteger, ByVal Flags As UInteger) As Integer
+    Public Declare Function SHGetSpecialFolderLocation Lib "Shell32.dll" (ByVal hwndOwner As IntPtr, ByVal nFolder As Integer, ByRef pidl As IntPtr) As Integer
+    Public Declare Auto Function SHGetFileInfoPidl Lib "shell32.dll" Alias "SHGetFileInfoA" (ByVal Pidl As IntPtr, ByVal FileAttributes As UInteger, ByRef fib As SHFILEINFO, ByVal FileInfo As UInteger, ByVal Flags As UInteger) As Integer
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
 
     Private Declare Auto Function SHGetFileInfo Lib "shell32" _
         (ByVal pszPath As String, _
@@ -59,7 +60,7 @@ Public Class clsGetIcon
     ''' </summary>
     Public Function getInfo(ByVal intWert As Integer, ByRef strWas As String) As System.Drawing.Icon
         Try
-            Dim intPidl As Integer
+            Dim intPidl As IntPtr
             Call SHGetSpecialFolderLocation(0, intWert, intPidl)
             Dim sfi As New SHFILEINFO
             Dim phildSize As Integer = Runtime.InteropServices.Marshal.SizeOf(sfi)
@@ -73,10 +74,14 @@ Public Class clsGetIcon
             Else
                 strWas = ""
             End If
-            ' The icon is captured before the second call overwrites sfi.
-            Dim icPidl As System.Drawing.Icon = System.Drawing.Icon.FromHandle(sfi.hIcon)
+            ' The icon is copied before the second call overwrites sfi, and the shell's icon handle
+            ' is destroyed.
+            Dim icPidl As System.Drawing.Icon = CType(System.Drawing.Icon.FromHandle(sfi.hIcon).Clone(), System.Drawing.Icon)
+            DestroyIcon(sfi.hIcon)
             sfi.szTypeName = Space$(255)
-            SHGetFileInfoPidl(intPidl, 0, sfi, phildSize, SHGFI_TYPENAME)
+            SHGetFileInfoPidl(intPidl, 0, sfi, phildSize, SHGFI_TYPENAME Or SHGFI_PIDL)
+            ' The item ID list that the shell allocated is freed.
+            Runtime.InteropServices.Marshal.FreeCoTaskMem(intPidl)
             ' The type name is only written to trace output and is not returned.
             Trace.WriteLine(sfi.szTypeName)
             getInfo = icPidl
@@ -108,8 +113,9 @@ Public Class clsGetIcon
                                             filIcon, _
                                              flagsIcon)
             ' If the shell found no icon, hIcon stays zero, FromHandle throws, and the Catch
-            ' returns Nothing.
-            Dim icFile As System.Drawing.Icon = System.Drawing.Icon.FromHandle(sfi.hIcon)
+            ' returns Nothing. The icon is copied and the shell's handle destroyed.
+            Dim icFile As System.Drawing.Icon = CType(System.Drawing.Icon.FromHandle(sfi.hIcon).Clone(), System.Drawing.Icon)
+            DestroyIcon(sfi.hIcon)
             sfi.szTypeName = Space$(255)
             SHGetFileInfo(szFilename, _
                                             0, _

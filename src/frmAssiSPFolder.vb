@@ -21,6 +21,7 @@ Public Class frmAssiSPFolder
         Dim endPoint1 As New Point(Me.Width, Panel2.Height - 1)
         Dim g As Graphics = Panel2.CreateGraphics()
         g.DrawLine(blackPen, startPoint1, endPoint1)
+        g.Dispose()
 
         Dim startPoint2 As New Point(0, 0)
         Dim endPoint2 As New Point(Me.Width, 0)
@@ -208,7 +209,7 @@ Public Class frmAssiSPFolder
         imlIcon.Images.Clear()
         lv.Items.Clear()
 
-        ' Exceptions end here silently, so the caller's Catch around GetPfad never sees them.
+        ' Exceptions are passed on, so the caller's Catch around GetPfad hides the icon fields.
         Try
 
             lv.LargeImageList = imlIcon
@@ -233,6 +234,7 @@ Public Class frmAssiSPFolder
             Me.lblIcon.Visible = True
 
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
