@@ -18,8 +18,8 @@ Public Class DORVAFENTools2010Start
 
     'Wird ausgeführt, wenn das Add-In entfernt wird
     Public Sub OnBeginShutdown(ByRef custom As System.Array) Implements Extensibility.IDTExtensibility2.OnBeginShutdown
-        ' Shutdown is where the held COM references are released. OnDisconnection does nothing, so
-        ' this is the only release point.
+        ' Shutdown is where the held COM references are released. OnDisconnection releases them
+        ' too, for an unload through the add-in manager, which calls it alone.
         Me.Dispose()
     End Sub
 
@@ -45,7 +45,8 @@ Public Class DORVAFENTools2010Start
     End Sub
     Public Sub OnDisconnection(ByVal RemoveMode As Extensibility.ext_DisconnectMode, ByRef custom As System.Array) _
                                                     Implements Extensibility.IDTExtensibility2.OnDisconnection
-
+        ' After OnBeginShutdown, Dispose finds everything released and skips it.
+        Me.Dispose()
     End Sub
     Public Sub OnStartupComplete(ByRef custom As System.Array) Implements Extensibility.IDTExtensibility2.OnStartupComplete
 

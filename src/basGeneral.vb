@@ -1070,7 +1070,7 @@ L4:
         ' One instance, the host itself, is allowed. With zero or one instance the function
         ' returns True.
         If lngCountAcc > 1 Then
-            MsgBox("Error_ZuVieleAccessOffen", MsgBoxStyle.Information)
+            MsgBox(GetMessageBoxMessage(My.Resources.Texte.Error_ZuVieleAccessOffen), MsgBoxStyle.Information)
         Else
             bValue = True
         End If

@@ -51,5 +51,6 @@ Module basMRU
         objVorhandenerSchluessel.SetValue("List" + lngID.ToString, strIn)
         keyClassesRoot.Close()
         objVorhandenerSchluessel.Close()
+        VorhandenerSchluessel.Close()
     End Sub
 End Module

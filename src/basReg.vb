@@ -30,6 +30,7 @@ Module basReg
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
         keyClassesRoot.Close()
         objVorhandenerSchluessel.Close()
+        VorhandenerSchluessel.Close()
     End Sub
     ''' <summary>
     ''' Returns "" when the Options key is missing and " " when only the value is missing, so
@@ -85,6 +86,7 @@ Module basReg
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
         keyClassesRoot.Close()
         objVorhandenerSchluessel.Close()
+        VorhandenerSchluessel.Close()
     End Sub
     ''' <summary>
     ''' Same return rules as ReadMsgboxOptions: "" without the key, " " without the value.
@@ -137,6 +139,7 @@ Module basReg
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
         keyClassesRoot.Close()
         objVorhandenerSchluessel.Close()
+        VorhandenerSchluessel.Close()
     End Sub
     ''' <summary>
     ''' Returns "" without the key and " " without the value.
@@ -183,6 +186,7 @@ Module basReg
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
         keyClassesRoot.Close()
         objVorhandenerSchluessel.Close()
+        VorhandenerSchluessel.Close()
     End Sub
     ''' <summary>
     ''' Returns "" without the key and " " without the value.
@@ -251,6 +255,7 @@ Module basReg
         objVorhandenerSchluessel.SetValue("Language", strIn)
         keyClassesRoot.Close()
         objVorhandenerSchluessel.Close()
+        VorhandenerSchluessel.Close()
     End Sub
     ''' <summary>
     ''' Shares the Options key with the other option groups, so these value names must not collide
@@ -278,6 +283,7 @@ Module basReg
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
         keyClassesRoot.Close()
         objVorhandenerSchluessel.Close()
+        VorhandenerSchluessel.Close()
     End Sub
     ''' <summary>
     ''' Returns "" without the key and " " without the value.
@@ -332,6 +338,7 @@ Module basReg
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
         keyClassesRoot.Close()
         objVorhandenerSchluessel.Close()
+        VorhandenerSchluessel.Close()
     End Sub
     ''' <summary>
     ''' Reads from the subkey for Abschnitt. A section never saved returns "", and a missing value

@@ -177,7 +177,7 @@ Module basVBE
         ' OpenSubKey returns Nothing when the key is missing, which leaves sName empty and the
         ' result False.
         If Not oReg Is Nothing Then
-            sName = oReg.GetValue("Path", 0)
+            sName = oReg.GetValue("Path", "")
             oReg.Close()
         End If
 

@@ -23,6 +23,7 @@ Public Class frmAssiColorFont
         vp2 = New Drawing.Point(Me.Width, Panel2.Height - 1)
         gr = Panel2.CreateGraphics
         gr.DrawLine(pn, vp1, vp2)
+        gr.Dispose()
         vp1 = New Drawing.Point(0, 0)
         vp2 = New Drawing.Point(Me.Width, 0)
         gr = Panel1.CreateGraphics
@@ -265,6 +266,7 @@ Public Class frmAssiColorFont
                 .ShowDialog()
                 lngColor = .Color
             End With
+            CD.Dispose()
         Else
             lngMin = 0
             lngMax = 0
@@ -340,6 +342,8 @@ Public Class frmAssiColorFont
                 End If
 
             End With
+            ' The preview font stays, as lblSelFont may show it.
+            FD.Dispose()
         End If
 
     End Sub
@@ -371,9 +375,10 @@ Public Class frmAssiColorFont
             lblSelColor.Visible = True
             picColor.Visible = True
         Else
-            ' Resets the swatch to the page colour so a colour picked earlier does not show when
-            ' the option is switched back on.
+            ' Resets the swatch to the page colour and forgets the pick, so a colour picked earlier
+            ' is not used when the option is switched back on.
             picColor.BackColor = Page2.BackColor
+            bolColorSelected = False
             btnColorSelectColor.Visible = False
             lblSelColor.Visible = False
             picColor.Visible = False
@@ -390,6 +395,7 @@ Public Class frmAssiColorFont
             dlgResult = .ShowDialog
             lngColor = .Color
         End With
+        CD.Dispose()
         ' OK keeps the picked colour and marks it with bolColorSelected. Cancel clears both and
         ' unchecks the start-colour option. Changing Checked here also runs
         ' chkColorUseStartColor_CheckedChanged.

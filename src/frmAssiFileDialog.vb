@@ -26,6 +26,7 @@ Public Class frmAssiFileDialog
         'Linie zeichnen
         objGrafik = Panel2.CreateGraphics
         objGrafik.DrawLine(objPen, objP1, objP3)
+        objGrafik.Dispose()
         objP2 = New Point(0, 0)
         objP4 = New Point(Me.Width, 0)
         objGrafik = Panel1.CreateGraphics
@@ -206,9 +207,9 @@ Public Class frmAssiFileDialog
                 '----------------------------------------
                 strFDUebergabeString = strFDUebergabeString & "   Dim strFile As String" & vbNewLine & vbNewLine
                 strFDUebergabeString = strFDUebergabeString & "   With fd" & vbNewLine
-                If (basGeneral.isTextOK(txtOpenFilename.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DefaultFileName = " & Chr(34) & txtOpenFilename.Text & Chr(34) & vbNewLine
-                If (basGeneral.isTextOK(txtOpenDialogTitle.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DialogTitle = " & Chr(34) & txtOpenDialogTitle.Text & Chr(34) & vbNewLine
-                If (basGeneral.isTextOK(txtOpenFolder.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DefaultDir = " & Chr(34) & txtOpenFolder.Text & Chr(34) & vbNewLine
+                If (basGeneral.isTextOK(txtOpenFilename.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DefaultFileName = " & Chr(34) & Replace(txtOpenFilename.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
+                If (basGeneral.isTextOK(txtOpenDialogTitle.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DialogTitle = " & Chr(34) & Replace(txtOpenDialogTitle.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
+                If (basGeneral.isTextOK(txtOpenFolder.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DefaultDir = " & Chr(34) & Replace(txtOpenFolder.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
 
                 ' Only rows with both a pattern and a description are written, and iWoher numbers
                 ' them without gaps. For example, if rows 1 and 4 are filled, they become Filter1
@@ -217,8 +218,8 @@ Public Class frmAssiFileDialog
                     If (basGeneral.isTextOK(Page2.Controls("txtOpenFilter" & iCount.ToString).Text)) _
                         AndAlso (basGeneral.isTextOK(Page2.Controls("txtOpenDesc" & iCount.ToString).Text)) _
                     Then
-                        strFDUebergabeString = strFDUebergabeString & "      .Filter" & CStr(iWoher) & "Suffix = " & Chr(34) & Page2.Controls("txtOpenFilter" & iCount.ToString).Text & Chr(34) & vbNewLine
-                        strFDUebergabeString = strFDUebergabeString & "      .Filter" & CStr(iWoher) & "Text = " & Chr(34) & Page2.Controls("txtOpenDesc" & iCount.ToString).Text & Chr(34) & vbNewLine
+                        strFDUebergabeString = strFDUebergabeString & "      .Filter" & CStr(iWoher) & "Suffix = " & Chr(34) & Replace(Page2.Controls("txtOpenFilter" & iCount.ToString).Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
+                        strFDUebergabeString = strFDUebergabeString & "      .Filter" & CStr(iWoher) & "Text = " & Chr(34) & Replace(Page2.Controls("txtOpenDesc" & iCount.ToString).Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
                         iWoher += 1
                     End If
                 Next iCount
@@ -249,16 +250,16 @@ Public Class frmAssiFileDialog
                 '----------------------------------------
                 strFDUebergabeString = strFDUebergabeString & "   Dim strFile As String" & vbNewLine & vbNewLine
                 strFDUebergabeString = strFDUebergabeString & "   With fd" & vbNewLine
-                If (basGeneral.isTextOK(txtSaveFilename.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DefaultFileName = " & Chr(34) & txtSaveFilename.Text & Chr(34) & vbNewLine
-                If (basGeneral.isTextOK(txtSaveExtension.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DefaultExt = " & Chr(34) & txtSaveExtension.Text & Chr(34) & vbNewLine
-                If (basGeneral.isTextOK(txtSaveFolder.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DefaultDir = " & Chr(34) & txtSaveFolder.Text & Chr(34) & vbNewLine
-                If (basGeneral.isTextOK(txtSaveDialogTitle.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DialogTitle = " & Chr(34) & txtSaveDialogTitle.Text & Chr(34) & vbNewLine
+                If (basGeneral.isTextOK(txtSaveFilename.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DefaultFileName = " & Chr(34) & Replace(txtSaveFilename.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
+                If (basGeneral.isTextOK(txtSaveExtension.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DefaultExt = " & Chr(34) & Replace(txtSaveExtension.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
+                If (basGeneral.isTextOK(txtSaveFolder.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DefaultDir = " & Chr(34) & Replace(txtSaveFolder.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
+                If (basGeneral.isTextOK(txtSaveDialogTitle.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DialogTitle = " & Chr(34) & Replace(txtSaveDialogTitle.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
                 For iCount = 1 To 5
                     If (basGeneral.isTextOK(Page3.Controls("txtSaveFilter" & iCount.ToString).Text)) _
                         AndAlso (basGeneral.isTextOK(Page3.Controls("txtSaveDescription" & iCount.ToString).Text)) _
                     Then
-                        strFDUebergabeString = strFDUebergabeString & "      .Filter" & CStr(iWoher) & "Suffix = " & Chr(34) & Page3.Controls("txtSaveFilter" & iCount.ToString).Text & Chr(34) & vbNewLine
-                        strFDUebergabeString = strFDUebergabeString & "      .Filter" & CStr(iWoher) & "Text = " & Chr(34) & Page3.Controls("txtSaveDescription" & iCount.ToString).Text & Chr(34) & vbNewLine
+                        strFDUebergabeString = strFDUebergabeString & "      .Filter" & CStr(iWoher) & "Suffix = " & Chr(34) & Replace(Page3.Controls("txtSaveFilter" & iCount.ToString).Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
+                        strFDUebergabeString = strFDUebergabeString & "      .Filter" & CStr(iWoher) & "Text = " & Chr(34) & Replace(Page3.Controls("txtSaveDescription" & iCount.ToString).Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
                         iWoher += 1
                     End If
                 Next iCount
@@ -273,7 +274,7 @@ Public Class frmAssiFileDialog
             Else
                 strFDUebergabeString = strFDUebergabeString & "   Dim strFolder As String" & vbNewLine & vbNewLine
                 strFDUebergabeString = strFDUebergabeString & "   With fd" & vbNewLine
-                If (basGeneral.isTextOK(txtFolderDialogTitle.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DialogTitle = " & Chr(34) & txtFolderDialogTitle.Text & Chr(34) & vbNewLine
+                If (basGeneral.isTextOK(txtFolderDialogTitle.Text)) Then strFDUebergabeString = strFDUebergabeString & "      .DialogTitle = " & Chr(34) & Replace(txtFolderDialogTitle.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & vbNewLine
 
                 ' The folder code always sets ShowNewFolderButton, to True or False, unlike the
                 ' optional text properties above.
@@ -375,6 +376,7 @@ Public Class frmAssiFileDialog
                     strOpenFilename = .FileName.ToString()
                 End If
             End With
+            objFileDialog.Dispose()
             If strOpenFilename <> "" Then
                 MsgBox(My.Resources.Texte.AssiFileDialogOpenFile & vbNewLine & strOpenFilename, MsgBoxStyle.Information, My.Resources.Texte.AssiFileDialogCaption)
             Else
@@ -397,6 +399,7 @@ Public Class frmAssiFileDialog
                     strSaveFilename = .FileName.ToString()
                 End If
             End With
+            objSaveFileDialog.Dispose()
             If strSaveFilename <> "" Then
                 MsgBox(My.Resources.Texte.AssiFileDialogSaveFile & vbNewLine & strSaveFilename, MsgBoxStyle.Information, My.Resources.Texte.AssiFileDialogCaption)
             Else
@@ -419,6 +422,7 @@ Public Class frmAssiFileDialog
                 .ShowDialog()
                 strFolder = .SelectedPath.ToString()
             End With
+            objFolderBrowserdialog.Dispose()
             If strFolder <> "" Then
                 MsgBox(My.Resources.Texte.AssiFileDialogFolder & vbNewLine & strFolder, MsgBoxStyle.Information, My.Resources.Texte.AssiFileDialogCaption)
             Else

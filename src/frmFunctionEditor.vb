@@ -127,8 +127,8 @@ Public Class frmFunctionEditor
         If chkOptionsOnlyProc.Checked = False Then
 
             ' With scope Public, type Function, name Foo and return Long, this gives "Public
-            ' Function Foo() As Long". Only this line falls back to "fnc_IhreFunction" for an
-            ' empty name. The header and the labels use p_ProcName as it stands.
+            ' Function Foo() As Long". An empty name box gives p_ProcName "fnc_IhreFunction", so
+            ' the header and the labels use the same name.
             strAusgabe = strAusgabe _
             & IIf(p_ProcStatic <> "", p_ProcAusgabe & " ", "") _
             & IIf(p_ProcGueltigkeit <> "", p_ProcGueltigkeit & " ", "") _
@@ -335,7 +335,7 @@ Public Class frmFunctionEditor
 
     Private Sub txtFunctionName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFunctionName.TextChanged
 
-        p_ProcName = Me.txtFunctionName.Text
+        p_ProcName = IIf(Me.txtFunctionName.Text <> "", Me.txtFunctionName.Text, "fnc_IhreFunction")
 
         Call MakeAusgabe()
 

@@ -139,7 +139,7 @@ Partial Public Class frmOptions
         '*********************************************************************************************************
         ' Daten aus der Base values lesen
         If Len(Trim(strOLD_UseGlobalVaraiable)) = 0 Then
-            chkFixedTitel.Checked = False
+            chkUseVariable.Checked = False
             txtVariable.Visible = False
         Else
             If strOLD_UseGlobalVaraiable = "1" Then

@@ -523,6 +523,12 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend Shared ReadOnly Property Error_ZuVieleAccessOffen() As String
+            Get
+                Return ResourceManager.GetString("Error_ZuVieleAccessOffen", resourceCulture)
+            End Get
+        End Property
+        
         Friend Shared ReadOnly Property FuctionErrElse() As String
             Get
                 Return ResourceManager.GetString("FuctionErrElse", resourceCulture)
