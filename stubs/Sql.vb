@@ -45,9 +45,9 @@ Friend Class AccessSql
 
     ''' <summary>An Access LIKE wildcard or [c] in SQLite's form.</summary>
     Private Shared Function LikeCharacter(ByVal m As Match) As String
+        If m.Value = "*" Then Return "%"
+        If m.Value = "?" Then Return "_"
         Dim c As String = If(m.Groups(1).Success, m.Groups(1).Value, m.Value)
-        If Not m.Groups(1).Success AndAlso c = "*" Then Return "%"
-        If Not m.Groups(1).Success AndAlso c = "?" Then Return "_"
         Return If("\%_".Contains(c), "\" & c, c)
     End Function
 

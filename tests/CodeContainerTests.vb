@@ -108,7 +108,7 @@ Public Class CodeContainerTests
                 f.chkSearchAlsoInCode.Checked = False
                 f.txtSearch.Text = "mem"
                 found.Add(Listed(f))
-                ' Wildcards and brackets in a description or the search are plain characters.
+                ' Wildcards in a description or the search are plain characters.
                 Save(f, "2 by 3", "Debug.Print 23", Nothing)
                 Save(f, "2*3", "Debug.Print 6", Nothing)
                 f.txtSearch.Text = "2*3"
