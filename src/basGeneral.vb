@@ -714,16 +714,16 @@ L4:
             Try
                 Dim CB As Object = gobjVBE.CommandBars.ActiveMenuBar
                 For Each m As Object In CB.Controls
-                    For Each μ As Object In m.Controls
-                        If μ.id = 756 Then 'AutoRun Direktfenster löschen
-                            μ.execute()
+                    For Each ctl As Object In m.Controls
+                        If ctl.id = 756 Then 'AutoRun Direktfenster löschen
+                            ctl.execute()
                         End If
                     Next
                 Next
                 For Each m As Object In CB.Controls
-                    For Each μ As Object In m.Controls
-                        If μ.id = 478 Then 'Direktfenster löschen 
-                            μ.execute()
+                    For Each ctl As Object In m.Controls
+                        If ctl.id = 478 Then 'Direktfenster löschen 
+                            ctl.execute()
                         End If
                     Next
                 Next
@@ -929,16 +929,16 @@ L4:
             Try
                 Dim CB As Object = gobjVBE.CommandBars.ActiveMenuBar
                 For Each m As Object In CB.Controls
-                    For Each μ As Object In m.Controls
-                        If μ.id = 756 Then 'AutoRun Direktfenster löschen
-                            μ.execute()
+                    For Each ctl As Object In m.Controls
+                        If ctl.id = 756 Then 'AutoRun Direktfenster löschen
+                            ctl.execute()
                         End If
                     Next
                 Next
                 For Each m As Object In CB.Controls
-                    For Each μ As Object In m.Controls
-                        If μ.id = 478 Then 'Direktfenster löschen
-                            μ.execute()
+                    For Each ctl As Object In m.Controls
+                        If ctl.id = 478 Then 'Direktfenster löschen
+                            ctl.execute()
                         End If
                     Next
                 Next
@@ -951,7 +951,7 @@ L4:
     Private Sub CommandBarButtonCodeContainerAdd_Click(ByVal ctrl As CommandBarButton, _
        ByRef cancelDefault As Boolean) Handles CommandBarButtonCodeContainerAdd.Click
 
-        Dim line As String = ""
+        Dim procName As String = ""
         Dim valR As String = ""
         Dim x As String = ""
         Dim codeMod As CodeModule = Nothing
@@ -964,19 +964,19 @@ L4:
             Dim startCol As Integer
             Dim selEndLine As Integer
             Dim EndCol As Integer
-            Dim endx As Integer
+            Dim procStart As Integer
             Dim EndLine As Integer
 
 
             ' GetSelection fills 1-based start and end positions. Only the start line is passed on
             ' to find the enclosing procedure.
             cp.GetSelection(start, startCol, selEndLine, EndCol)
-            valR = basVBE.GetCurrentProcs(start, endx, EndLine, line, codeMod)
-            x = basVBE.getCode(endx, EndLine, codeMod, valR)
+            valR = basVBE.GetCurrentProcs(start, procStart, EndLine, procName, codeMod)
+            x = basVBE.getCode(procStart, EndLine, codeMod, valR)
             ' These module fields are how the code and procedure name reach frmAddCodeContainer.
             ' They must be set before ShowDialog.
             strFunction = x
-            strFunctionName = line
+            strFunctionName = procName
             iSelOption = OptionsAuswahl.OptionAllgemein
             Using f As New frmAddCodeContainer
                 f.ShowDialog()
@@ -1249,9 +1249,9 @@ L4:
             ' this step never changes the result.
             Dim CB As Object = gobjVBE.CommandBars.ActiveMenuBar
             For Each m As Object In CB.Controls
-                For Each μ As Object In m.Controls
-                    If μ.id = 3 Then 'Direktfenster  
-                        μ.execute()
+                For Each ctl As Object In m.Controls
+                    If ctl.id = 3 Then 'Direktfenster  
+                        ctl.execute()
                     End If
                 Next
             Next
@@ -1303,9 +1303,9 @@ L4:
         Try
             Dim CB As Object = gobjVBE.CommandBars.ActiveMenuBar
             For Each m As Object In CB.Controls
-                For Each μ As Object In m.Controls
-                    If μ.id = 3 Then 'Direktfenster  
-                        μ.execute()
+                For Each ctl As Object In m.Controls
+                    If ctl.id = 3 Then 'Direktfenster  
+                        ctl.execute()
                     End If
                 Next
             Next
@@ -1359,9 +1359,9 @@ L4:
         Try
             Dim CB As Object = gobjVBE.CommandBars.ActiveMenuBar
             For Each m As Object In CB.Controls
-                For Each μ As Object In m.Controls
-                    If μ.id = 3 Then 'Direktfenster  
-                        μ.execute()
+                For Each ctl As Object In m.Controls
+                    If ctl.id = 3 Then 'Direktfenster  
+                        ctl.execute()
                     End If
                 Next
             Next
@@ -1412,9 +1412,9 @@ L4:
         Try
             Dim CB As Object = gobjVBE.CommandBars.ActiveMenuBar
             For Each m As Object In CB.Controls
-                For Each μ As Object In m.Controls
-                    If μ.id = 3 Then 'Direktfenster  
-                        μ.execute()
+                For Each ctl As Object In m.Controls
+                    If ctl.id = 3 Then 'Direktfenster  
+                        ctl.execute()
                     End If
                 Next
             Next
@@ -1582,9 +1582,9 @@ L4:
         Try
             Dim CB As Object = gobjVBE.CommandBars.ActiveMenuBar
             For Each m As Object In CB.Controls
-                For Each μ As Object In m.Controls
-                    If μ.id = 3 Then 'Direktfenster  
-                        μ.execute()
+                For Each ctl As Object In m.Controls
+                    If ctl.id = 3 Then 'Direktfenster  
+                        ctl.execute()
                     End If
                 Next
             Next

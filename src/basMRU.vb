@@ -40,16 +40,16 @@ Module basMRU
         Dim BasisPfad As String = "Software\\DORVAFEN\\DORVAFENTools2010\\MRU"
         Dim VorhandenerSchluessel As Microsoft.Win32.RegistryKey
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim keyClassesRoot As Microsoft.Win32.RegistryKey
+        Dim keyCurrentUser As Microsoft.Win32.RegistryKey
 
-        keyClassesRoot = My.Computer.Registry.CurrentUser
+        keyCurrentUser = My.Computer.Registry.CurrentUser
         ' CreateSubKey makes sure the key exists, so the writable OpenSubKey below does not return
         ' Nothing.
-        VorhandenerSchluessel = keyClassesRoot.CreateSubKey(BasisPfad)
+        VorhandenerSchluessel = keyCurrentUser.CreateSubKey(BasisPfad)
         objVorhandenerSchluessel = _
             Microsoft.Win32.Registry.CurrentUser.OpenSubKey(BasisPfad, True)
         objVorhandenerSchluessel.SetValue("List" + lngID.ToString, strIn)
-        keyClassesRoot.Close()
+        keyCurrentUser.Close()
         objVorhandenerSchluessel.Close()
         VorhandenerSchluessel.Close()
     End Sub

@@ -8,10 +8,10 @@ Module basReg
         Dim BasisPfad As String = "Software\\DORVAFEN\\GalriRia\\Options"
         Dim VorhandenerSchluessel As Microsoft.Win32.RegistryKey
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim keyClassesRoot As Microsoft.Win32.RegistryKey
+        Dim keyCurrentUser As Microsoft.Win32.RegistryKey
         Dim KeyName As String = ""
 
-        keyClassesRoot = My.Computer.Registry.CurrentUser
+        keyCurrentUser = My.Computer.Registry.CurrentUser
 
         ' This mapping must match the one in ReadMsgboxOptions, or saved values are never found. A
         ' value not listed leaves KeyName empty, which targets the key's default value.
@@ -24,11 +24,11 @@ Module basReg
 
         ' CreateSubKey creates the path on the first save. Without it, the writable OpenSubKey
         ' below would return Nothing.
-        VorhandenerSchluessel = keyClassesRoot.CreateSubKey(BasisPfad)
+        VorhandenerSchluessel = keyCurrentUser.CreateSubKey(BasisPfad)
         objVorhandenerSchluessel = _
             Microsoft.Win32.Registry.CurrentUser.OpenSubKey(BasisPfad, True)
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
-        keyClassesRoot.Close()
+        keyCurrentUser.Close()
         objVorhandenerSchluessel.Close()
         VorhandenerSchluessel.Close()
     End Sub
@@ -65,10 +65,10 @@ Module basReg
         Dim BasisPfad As String = "Software\\DORVAFEN\\GalriRia\\TaskDialog\\Values"
         Dim VorhandenerSchluessel As Microsoft.Win32.RegistryKey
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim keyClassesRoot As Microsoft.Win32.RegistryKey
+        Dim keyCurrentUser As Microsoft.Win32.RegistryKey
         Dim KeyName As String = ""
 
-        keyClassesRoot = My.Computer.Registry.CurrentUser
+        keyCurrentUser = My.Computer.Registry.CurrentUser
 
         ' Must stay in step with the names in ReadTaskDialogValues.
         Select Case iVal
@@ -80,11 +80,11 @@ Module basReg
             Case TaskDialogValues.strResult : KeyName = "TaskDialogResult"
         End Select
 
-        VorhandenerSchluessel = keyClassesRoot.CreateSubKey(BasisPfad)
+        VorhandenerSchluessel = keyCurrentUser.CreateSubKey(BasisPfad)
         objVorhandenerSchluessel = _
             Microsoft.Win32.Registry.CurrentUser.OpenSubKey(BasisPfad, True)
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
-        keyClassesRoot.Close()
+        keyCurrentUser.Close()
         objVorhandenerSchluessel.Close()
         VorhandenerSchluessel.Close()
     End Sub
@@ -122,10 +122,10 @@ Module basReg
         Dim BasisPfad As String = "Software\\DORVAFEN\\GalriRia\\Options"
         Dim VorhandenerSchluessel As Microsoft.Win32.RegistryKey
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim keyClassesRoot As Microsoft.Win32.RegistryKey
+        Dim keyCurrentUser As Microsoft.Win32.RegistryKey
         Dim KeyName As String = ""
 
-        keyClassesRoot = My.Computer.Registry.CurrentUser
+        keyCurrentUser = My.Computer.Registry.CurrentUser
 
         ' Must match the mapping in ReadFunctionOptions.
         Select Case iVal
@@ -133,11 +133,11 @@ Module basReg
             Case OptionsFunctions.strFunctionName : KeyName = "OwnFunctionName"
         End Select
 
-        VorhandenerSchluessel = keyClassesRoot.CreateSubKey(BasisPfad)
+        VorhandenerSchluessel = keyCurrentUser.CreateSubKey(BasisPfad)
         objVorhandenerSchluessel = _
             Microsoft.Win32.Registry.CurrentUser.OpenSubKey(BasisPfad, True)
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
-        keyClassesRoot.Close()
+        keyCurrentUser.Close()
         objVorhandenerSchluessel.Close()
         VorhandenerSchluessel.Close()
     End Sub
@@ -168,10 +168,10 @@ Module basReg
         Dim BasisPfad As String = "Software\\DORVAFEN\\GalriRia\\Options"
         Dim VorhandenerSchluessel As Microsoft.Win32.RegistryKey
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim keyClassesRoot As Microsoft.Win32.RegistryKey
+        Dim keyCurrentUser As Microsoft.Win32.RegistryKey
         Dim KeyName As String = ""
 
-        keyClassesRoot = My.Computer.Registry.CurrentUser
+        keyCurrentUser = My.Computer.Registry.CurrentUser
 
         ' Must match ReadRecordsetOptions. UseDoUntil and UseDoWhile are stored as separate
         ' values, and nothing here keeps them exclusive.
@@ -180,11 +180,11 @@ Module basReg
             Case OptionsRecordset.UseDoWhile : KeyName = "UseDoWhile"
         End Select
 
-        VorhandenerSchluessel = keyClassesRoot.CreateSubKey(BasisPfad)
+        VorhandenerSchluessel = keyCurrentUser.CreateSubKey(BasisPfad)
         objVorhandenerSchluessel = _
             Microsoft.Win32.Registry.CurrentUser.OpenSubKey(BasisPfad, True)
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
-        keyClassesRoot.Close()
+        keyCurrentUser.Close()
         objVorhandenerSchluessel.Close()
         VorhandenerSchluessel.Close()
     End Sub
@@ -246,14 +246,14 @@ Module basReg
         Dim BasisPfad As String = "Software\\DORVAFEN\\GalriRia\\Start"
         Dim VorhandenerSchluessel As Microsoft.Win32.RegistryKey
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim keyClassesRoot As Microsoft.Win32.RegistryKey
+        Dim keyCurrentUser As Microsoft.Win32.RegistryKey
 
-        keyClassesRoot = My.Computer.Registry.CurrentUser
-        VorhandenerSchluessel = keyClassesRoot.CreateSubKey(BasisPfad)
+        keyCurrentUser = My.Computer.Registry.CurrentUser
+        VorhandenerSchluessel = keyCurrentUser.CreateSubKey(BasisPfad)
         objVorhandenerSchluessel = _
             Microsoft.Win32.Registry.CurrentUser.OpenSubKey(BasisPfad, True)
         objVorhandenerSchluessel.SetValue("Language", strIn)
-        keyClassesRoot.Close()
+        keyCurrentUser.Close()
         objVorhandenerSchluessel.Close()
         VorhandenerSchluessel.Close()
     End Sub
@@ -265,10 +265,10 @@ Module basReg
         Dim BasisPfad As String = "Software\\DORVAFEN\\GalriRia\\Options"
         Dim VorhandenerSchluessel As Microsoft.Win32.RegistryKey
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim keyClassesRoot As Microsoft.Win32.RegistryKey
+        Dim keyCurrentUser As Microsoft.Win32.RegistryKey
         Dim KeyName As String = ""
 
-        keyClassesRoot = My.Computer.Registry.CurrentUser
+        keyCurrentUser = My.Computer.Registry.CurrentUser
 
         ' Must match the mapping in ReadDAOptions.
         Select Case iVal
@@ -277,11 +277,11 @@ Module basReg
             Case OptionsDomainAssi.UseTB : KeyName = "UseTB"
         End Select
 
-        VorhandenerSchluessel = keyClassesRoot.CreateSubKey(BasisPfad)
+        VorhandenerSchluessel = keyCurrentUser.CreateSubKey(BasisPfad)
         objVorhandenerSchluessel = _
             Microsoft.Win32.Registry.CurrentUser.OpenSubKey(BasisPfad, True)
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
-        keyClassesRoot.Close()
+        keyCurrentUser.Close()
         objVorhandenerSchluessel.Close()
         VorhandenerSchluessel.Close()
     End Sub
@@ -317,10 +317,10 @@ Module basReg
         Dim BasisPfad As String = "Software\\DORVAFEN\\GalriRia\\Options\\CodeContainer\\" + Abschnitt.ToString
         Dim VorhandenerSchluessel As Microsoft.Win32.RegistryKey
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim keyClassesRoot As Microsoft.Win32.RegistryKey
+        Dim keyCurrentUser As Microsoft.Win32.RegistryKey
         Dim KeyName As String = ""
 
-        keyClassesRoot = My.Computer.Registry.CurrentUser
+        keyCurrentUser = My.Computer.Registry.CurrentUser
 
         ' Must match the mapping in ReadCCOptions.
         Select Case iVal
@@ -332,11 +332,11 @@ Module basReg
             Case OptionsCodeContainer.Win : KeyName = "Win"
         End Select
 
-        VorhandenerSchluessel = keyClassesRoot.CreateSubKey(BasisPfad)
+        VorhandenerSchluessel = keyCurrentUser.CreateSubKey(BasisPfad)
         objVorhandenerSchluessel = _
             Microsoft.Win32.Registry.CurrentUser.OpenSubKey(BasisPfad, True)
         objVorhandenerSchluessel.SetValue(KeyName, strIn)
-        keyClassesRoot.Close()
+        keyCurrentUser.Close()
         objVorhandenerSchluessel.Close()
         VorhandenerSchluessel.Close()
     End Sub

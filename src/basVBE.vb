@@ -114,7 +114,7 @@ Module basVBE
     Public Function getCode(iStart As Integer, iEnd As Integer,
                             MyCodeModule As Microsoft.Vbe.Interop.CodeModule,
                             strProc As String) As String
-        Dim sTmp As Boolean
+        Dim bolFound As Boolean
         Dim i As Integer
         Dim sOutput As String
         Dim sString As String
@@ -125,7 +125,7 @@ Module basVBE
         sOutput = ""
         sCode = ""
         sString = ""
-        sTmp = False
+        bolFound = False
 
         'processing
         For i = iStart To (iEnd + iStart - 1)
@@ -136,13 +136,13 @@ Module basVBE
             If InStr(sString, strProc) > 0 Then
                 If Trim(Left(sString, 1)) = "'" Or Trim(Left(sString, 3)) = "rem" Then
                 Else
-                    sTmp = True
+                    bolFound = True
                 End If
             End If
 
-            ' sTmp is never reset, so every line from the first match to the end of the range is
+            ' bolFound is never reset, so every line from the first match to the end of the range is
             ' copied, and lines above the match (such as comments before the header) are dropped.
-            If sTmp = True Then
+            If bolFound = True Then
                 sCode = sCode & MyCodeModule.Lines(i, 1) & vbCrLf
             End If
 

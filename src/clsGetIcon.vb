@@ -63,11 +63,11 @@ Public Class clsGetIcon
             Dim intPidl As IntPtr
             Call SHGetSpecialFolderLocation(0, intWert, intPidl)
             Dim sfi As New SHFILEINFO
-            Dim phildSize As Integer = Runtime.InteropServices.Marshal.SizeOf(sfi)
+            Dim cbFileInfo As Integer = Runtime.InteropServices.Marshal.SizeOf(sfi)
             ' This is SHGFI_ICON Or SHGFI_DISPLAYNAME Or SHGFI_PIDL = &H308: icon plus name, with
             ' the first argument treated as an item ID list.
-            Dim getDisplayName As Integer = &H100 Or &H200 Or &H8
-            If SHGetFileInfoPidl(intPidl, 0, sfi, Runtime.InteropServices.Marshal.SizeOf(sfi), getDisplayName) Then
+            Dim flagsInfo As Integer = &H100 Or &H200 Or &H8
+            If SHGetFileInfoPidl(intPidl, 0, sfi, Runtime.InteropServices.Marshal.SizeOf(sfi), flagsInfo) Then
                 ' Proper case is applied before the text is cut at the first null, e.g. "my
                 ' documents" becomes "My Documents".
                 strWas = GetStrFromBufferA(StrConv(sfi.szDisplayName, vbProperCase))
@@ -79,7 +79,7 @@ Public Class clsGetIcon
             Dim icPidl As System.Drawing.Icon = CType(System.Drawing.Icon.FromHandle(sfi.hIcon).Clone(), System.Drawing.Icon)
             DestroyIcon(sfi.hIcon)
             sfi.szTypeName = Space$(255)
-            SHGetFileInfoPidl(intPidl, 0, sfi, phildSize, SHGFI_TYPENAME Or SHGFI_PIDL)
+            SHGetFileInfoPidl(intPidl, 0, sfi, cbFileInfo, SHGFI_TYPENAME Or SHGFI_PIDL)
             ' The item ID list that the shell allocated is freed.
             Runtime.InteropServices.Marshal.FreeCoTaskMem(intPidl)
             ' The type name is only written to trace output and is not returned.
@@ -104,13 +104,13 @@ Public Class clsGetIcon
     Public Function getIcon(ByVal szFilename As String) As System.Drawing.Icon
         Try
             Dim sfi As New SHFILEINFO
-            Dim filIcon As Integer = Runtime.InteropServices.Marshal.SizeOf(sfi)
+            Dim cbFileInfo As Integer = Runtime.InteropServices.Marshal.SizeOf(sfi)
             Dim flagsIcon As Integer = SHGFI_ICON
             ' With no size flag the shell returns the large icon (SHGFI_LARGEICON = 0).
             SHGetFileInfo(szFilename, _
                                              0, _
                                             sfi, _
-                                            filIcon, _
+                                            cbFileInfo, _
                                              flagsIcon)
             ' If the shell found no icon, hIcon stays zero, FromHandle throws, and the Catch
             ' returns Nothing. The icon is copied and the shell's handle destroyed.
@@ -120,7 +120,7 @@ Public Class clsGetIcon
             SHGetFileInfo(szFilename, _
                                             0, _
                                            sfi, _
-                                           filIcon, SHGFI_TYPENAME)
+                                           cbFileInfo, SHGFI_TYPENAME)
             Trace.WriteLine(sfi.szTypeName)
             getIcon = icFile
         Catch ex As Exception

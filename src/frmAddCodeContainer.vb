@@ -66,12 +66,12 @@ Public Class frmAddCodeContainer
     ''' Draws a dark-gray line along the top edge of Panel1. The parameter e is never read.
     ''' </summary>
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
-        Dim YellowPen As New Pen(Color.DarkGray)
+        Dim GrayPen As New Pen(Color.DarkGray)
         Dim Start1 As New Point(0, 0)
         Dim End1 As New Point(Me.Width, 0)
         Dim fx As Graphics = Panel1.CreateGraphics
-        fx.DrawLine(YellowPen, Start1, End1)
-        YellowPen.Dispose()
+        fx.DrawLine(GrayPen, Start1, End1)
+        GrayPen.Dispose()
         fx.Dispose()
     End Sub
     Private Sub frmAddCodeContainer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -96,7 +96,7 @@ Public Class frmAddCodeContainer
         Dim strMyENG As Microsoft.Office.Interop.Access.Dao.DBEngine
         Dim strMyWS As Microsoft.Office.Interop.Access.Dao.Workspace
         Dim strMyCode As String
-        Dim strMyCodeA As String
+        Dim strMyGroup As String
         Dim strReturn As String = ""
 
         strMyName = "fnc_Dlookup"
@@ -114,15 +114,15 @@ Public Class frmAddCodeContainer
         strMyWS = strMyENG.Workspaces(0)
         strMyDB = strMyWS.OpenDatabase(strMyDatabase, False, False)
         strMyCode = ""
-        strMyCodeA = ""
+        strMyGroup = ""
         ' Type 4 opens a read-only snapshot, which is enough for lookups.
         strMyREC = strMyDB.OpenRecordset(strMySQL, 4)
         With strMyREC
             Do While strMyREC.EOF = False
                 strMyCode = "" & strMyREC.Fields("memCode").Value
                 If isTextOK(strMyCode) Then
-                    strMyCodeA = "" & strMyREC.Fields("strGroup").Value
-                    If isTextOK(strMyCodeA) Then
+                    strMyGroup = "" & strMyREC.Fields("strGroup").Value
+                    If isTextOK(strMyGroup) Then
                         ' Every matching row with code overwrites the group and the return value,
                         ' so the last such row wins.
                         strGroup = strMyREC.Fields("strGroup").Value

@@ -97,8 +97,8 @@ Public Class frmAssiLeer
     End Sub
 
     Private Sub btnInfo_Click(sender As System.Object, e As System.EventArgs) Handles btnInfo.Click
-        Using objOption As New frmAbout
-            objOption.ShowDialog()
+        Using objAbout As New frmAbout
+            objAbout.ShowDialog()
         End Using
     End Sub
 

@@ -15,19 +15,19 @@ Public Class frmAssiSPFolder
     ''' of Panel1.
     ''' </summary>
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-        Dim blackPen As New Pen(Color.DarkGray)
+        Dim grayPen As New Pen(Color.DarkGray)
         ' Height - 1 puts the line on the last visible row of Panel2.
         Dim startPoint1 As New Point(0, Panel2.Height - 1)
         Dim endPoint1 As New Point(Me.Width, Panel2.Height - 1)
         Dim g As Graphics = Panel2.CreateGraphics()
-        g.DrawLine(blackPen, startPoint1, endPoint1)
+        g.DrawLine(grayPen, startPoint1, endPoint1)
         g.Dispose()
 
         Dim startPoint2 As New Point(0, 0)
         Dim endPoint2 As New Point(Me.Width, 0)
         g = Panel1.CreateGraphics()
-        g.DrawLine(blackPen, startPoint2, endPoint2)
-        blackPen.Dispose()
+        g.DrawLine(grayPen, startPoint2, endPoint2)
+        grayPen.Dispose()
         g.Dispose()
     End Sub
 

@@ -132,18 +132,17 @@ Public Class frmCodeContainer
     ''' duplicate check.
     ''' </summary>
     Public Sub fillsShortcutCombo(Optional ByVal selSID As String = "-")
-        Dim CodeGroups() As MTGCComboBoxItem
+        Dim ShortcutItems() As MTGCComboBoxItem
         Dim iCount As Integer
-        ' Upper bound 10 gives 11 slots, "none" plus 1 to 10. This local array hides the
-        ' CodeGroups field.
-        ReDim CodeGroups(10)
+        ' Upper bound 10 gives 11 slots, "none" plus 1 to 10.
+        ReDim ShortcutItems(10)
         iCount = 0
         cboShortcuts.Items.Clear()
-        CodeGroups(0) = New MTGCComboBoxItem(My.Resources.Texte.cboNoneKey, "0", "", "")
+        ShortcutItems(0) = New MTGCComboBoxItem(My.Resources.Texte.cboNoneKey, "0", "", "")
         For i As Integer = 1 To 10
-            CodeGroups(i) = New MTGCComboBoxItem(i.ToString, i.ToString, "", "")
+            ShortcutItems(i) = New MTGCComboBoxItem(i.ToString, i.ToString, "", "")
         Next
-        cboShortcuts.Items.AddRange(CodeGroups)
+        cboShortcuts.Items.AddRange(ShortcutItems)
         If selSID = "-" Or selSID = "" Then
             cboShortcuts.SelectedIndex = 0
         Else
@@ -298,7 +297,7 @@ Public Class frmCodeContainer
         Dim rst As Microsoft.Office.Interop.Access.Dao.Recordset
         wksO = dbsO.Workspaces(0)
         dbs = wksO.OpenDatabase(strPath, False, False)
-        Dim strGroup_key As String = ""
+        Dim strCode As String = ""
         Dim strLngShortcut As String = ""
 
         rst = dbs.OpenRecordset(strSQL, Microsoft.Office.Interop.Access.Dao.RecordsetTypeEnum.dbOpenSnapshot)
@@ -306,8 +305,8 @@ Public Class frmCodeContainer
             Do While .EOF = False
 
                 ' Concatenating with "" turns a Null field into an empty string before the check.
-                strGroup_key = "" & rst.Fields("memCode").Value
-                If isTextOK(strGroup_key) Then
+                strCode = "" & rst.Fields("memCode").Value
+                If isTextOK(strCode) Then
                     strLngShortcut = "" & rst.Fields("strGroup").Value
                     If isTextOK(strLngShortcut) Then
                         strGroup = rst.Fields("strGroup").Value
@@ -354,7 +353,7 @@ Public Class frmCodeContainer
         Dim strSQL As String = ""
         strSQL = "SELECT * "
         strSQL += "FROM tbl_UserCode "
-        Dim strGroup_key As String = ""
+        Dim strCode As String = ""
 
         Dim dbsO As New Microsoft.Office.Interop.Access.Dao.DBEngine
         Dim wksO As Microsoft.Office.Interop.Access.Dao.Workspace
@@ -812,12 +811,12 @@ Public Class frmCodeContainer
     ''' box falls back to index 0. That raises this handler again with "0" and ends there.
     ''' </summary>
     Private Sub cboShortcuts_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboShortcuts.SelectedIndexChanged
-        Dim strSbt As String = "0"
+        Dim strSID As String = "0"
         If cboShortcuts.SelectedIndex = 0 Then
         Else
-            strSbt = cboShortcuts.Text
+            strSID = cboShortcuts.Text
         End If
-        If fnc_DlookupID(strSbt, Me.txtDescription.Text) Then
+        If fnc_DlookupID(strSID, Me.txtDescription.Text) Then
             MsgBox(GetMessageBoxMessage(My.Resources.Texte.cboIDSchonVorhanden), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, My.Resources.Texte.AssiCodeContainerCaption)
             cboShortcuts.SelectedIndex = 0
         End If

@@ -29,7 +29,7 @@ Public Class frmMsgBoxAssi
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
 
         ' Draws a separator line along the top edge (y = 0) of Panel1, as wide as the form.
-        Dim circlePen As New System.Drawing.Pen(System.Drawing.Color.DarkGray)
+        Dim linePen As New System.Drawing.Pen(System.Drawing.Color.DarkGray)
         Dim graphics = Panel1.CreateGraphics()
         ' Draw the line
         Dim Punkt1 As New System.Drawing.Point
@@ -38,9 +38,9 @@ Public Class frmMsgBoxAssi
         Punkt1.Y = 0
         Punkt2.X = Me.Width
         Punkt2.Y = 0
-        graphics.DrawLine(circlePen, Punkt1, Punkt2)
+        graphics.DrawLine(linePen, Punkt1, Punkt2)
         ' Release the drawing resources
-        circlePen.Dispose()
+        linePen.Dispose()
         graphics.Dispose()
 
     End Sub
@@ -256,7 +256,7 @@ Public Class frmMsgBoxAssi
         Dim lngdefaultButtons2 As Integer
         Dim lngsymbols As Integer
         Dim syssystemModal As String
-        Dim lngsymbols2 As Integer
+        Dim lngSystemModal As Integer
         ' ermitteln der optionswerte
         HoleOptionsValues()
         ' Variablen vorbelegen
@@ -361,7 +361,7 @@ Public Class frmMsgBoxAssi
         'SystemModal festlegen
         If Me.chkSystemModal.Checked = True Then
             syssystemModal = "vbSystemModal"
-            lngsymbols2 = 4096
+            lngSystemModal = 4096
         End If
 
         ' strButtons zusammensetzen
@@ -382,7 +382,7 @@ Public Class frmMsgBoxAssi
 
         If Len(syssystemModal) > 0 Then
             strButtons = strButtons & " OR " & syssystemModal
-            lngAuswahl = lngAuswahl + lngsymbols2
+            lngAuswahl = lngAuswahl + lngSystemModal
         End If
 
         strButtons = Trim(RTrim(strButtons))
@@ -455,7 +455,7 @@ Public Class frmMsgBoxAssi
     Private Sub opOKCancel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opOKCancel.CheckedChanged
         showDefaultButtons(2)
     End Sub
-    Private Sub opAbotzRentryIgnore_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opAbortRentryIgnore.CheckedChanged
+    Private Sub opAbortRentryIgnore_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opAbortRentryIgnore.CheckedChanged
         showDefaultButtons(3)
     End Sub
     Private Sub opYesNoCancel_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opYesNoCancel.CheckedChanged

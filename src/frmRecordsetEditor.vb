@@ -283,14 +283,14 @@ Public Class frmRecordsetEditor
     ''' is not called, so this form's Paint event is not raised.
     ''' </summary>
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
-        Dim objBlack As New Pen(Color.DarkGray)
+        Dim objGrayPen As New Pen(Color.DarkGray)
         Dim MyPoint1 As New Point(0, 0)
         Dim MyPoint2 As New Point(Me.Width, 0)
         Dim objGr As Graphics
         objGr = Panel1.CreateGraphics
-        objGr.DrawLine(objBlack, MyPoint1, MyPoint2)
+        objGr.DrawLine(objGrayPen, MyPoint1, MyPoint2)
 
-        objBlack.Dispose()
+        objGrayPen.Dispose()
         objGr.Dispose()
     End Sub
 

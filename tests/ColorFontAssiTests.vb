@@ -16,7 +16,7 @@ Public Class ColorFontAssiTests
             Button(vbe, "DORVAFENTools2010_FontColorWizard").Execute()
         Next
 
-        Dim pane = vbe.ActiveCodePane.CodeModule
+        Dim codeModule = vbe.ActiveCodePane.CodeModule
         Assert.Contains(String.Join(vbCrLf, {"' Created by DORVAFEN Tools 2010", "   Dim FontDlg As New clsFontColorDialog2010",
             "   Dim strFontName             As String", "   Dim bolFontUnderline        As Boolean", "   Dim bolFontStrikeout        As Boolean",
             "   Dim bolFontItalic           As Boolean", "   Dim bolFontBold             As Boolean", "   Dim lngFontSize             As Long",
@@ -24,9 +24,9 @@ Public Class ColorFontAssiTests
             "       .DefFontMin = 8", "       .DefFontMax = 72", "       .DefFontSize = 10", "       '.DefFontName = ""Arial"" ' Your default Fontname",
             "       strFontName = .ShowFont", "       lngFontSize = .FontSize", "       lngFontColor = .FontColor", "       bolFontBold = .FontBold",
             "       bolFontItalic = .FontItalic", "       bolFontStrikeout = .FontStrikeOut", "       bolFontUnderline = .FontUnderline",
-            "    End With", "End Sub"}), pane.Lines(1, pane.CountOfLines))
+            "    End With", "End Sub"}), codeModule.Lines(1, codeModule.CountOfLines))
         Assert.Contains("strFontName = .ShowFont", Clipboard.GetText())
-        Assert.Contains(Clipboard.GetText(), pane.Lines(1, pane.CountOfLines))
+        Assert.Contains(Clipboard.GetText(), codeModule.Lines(1, codeModule.CountOfLines))
         Dim cls = vbe.ActiveVBProject.VBComponents.Item("clsFontColorDialog2010").CodeModule
         Assert.Equal(GalriRia.My.Resources.Resources.clsFontColorDialog2010WordExcel.Replace(vbCrLf, vbLf), cls.Lines(1, cls.CountOfLines).Replace(vbCrLf, vbLf))
     End Sub

@@ -14,10 +14,10 @@ Public Class FileDialogAssiTests
             End Sub)
         Button(vbe, "DORVAFENTools2010_FileFolderWizard").Execute()
 
-        Dim pane = vbe.ActiveCodePane.CodeModule
+        Dim codeModule = vbe.ActiveCodePane.CodeModule
         Assert.Contains(String.Join(vbCrLf, {"' Created by DORVAFEN Tools 2010", "   Dim fd As New clsFileDialog2010", "   Dim strFile As String", "",
             "   With fd", "      .DialogTitle = ""Pick a file""", "      .Filter1Suffix = ""*.txt""", "      .Filter1Text = ""Text files""",
-            "      .ShowOpen", "      strFile = .FileName", "   End With", "", "End Sub"}), pane.Lines(1, pane.CountOfLines))
+            "      .ShowOpen", "      strFile = .FileName", "   End With", "", "End Sub"}), codeModule.Lines(1, codeModule.CountOfLines))
         Dim cls = vbe.ActiveVBProject.VBComponents.Item("clsFileDialog2010").CodeModule
         Assert.Equal(GalriRia.My.Resources.Resources.FileDialogWordExcel.Replace(vbCrLf, vbLf), cls.Lines(1, cls.CountOfLines).Replace(vbCrLf, vbLf))
     End Sub

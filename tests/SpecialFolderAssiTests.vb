@@ -14,10 +14,10 @@ Public Class SpecialFolderAssiTests
             End Sub)
         Button(vbe, "DORVAFENTools2010_SpecialFolder").Execute()
 
-        Dim pane = vbe.ActiveCodePane.CodeModule
+        Dim codeModule = vbe.ActiveCodePane.CodeModule
         Assert.Contains(String.Join(vbCrLf, {"' Created by DORVAFEN Tools 2010", "   Dim strPath As String", "   strPath = GetSpecialFolder(APPDATA)",
-            "", "End Sub"}), pane.Lines(1, pane.CountOfLines))
-        Assert.DoesNotContain("MYPICTURES", pane.Lines(1, pane.CountOfLines))
+            "", "End Sub"}), codeModule.Lines(1, codeModule.CountOfLines))
+        Assert.DoesNotContain("MYPICTURES", codeModule.Lines(1, codeModule.CountOfLines))
         Dim bas = vbe.ActiveVBProject.VBComponents.Item("basSpecialFolder").CodeModule
         Assert.Equal(GalriRia.My.Resources.Resources.basSpecialFolder.Replace(vbCrLf, vbLf), bas.Lines(1, bas.CountOfLines).Replace(vbCrLf, vbLf))
     End Sub
