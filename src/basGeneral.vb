@@ -60,7 +60,7 @@ Module basGeneral
 
         ' Binds accessApplication through the file name of the active VBA project.
         ' getAccessVersion and AllViews read accessApplication, so this must run before them.
-        accessApplication = GetObject(DirectCast(gobjVBE.ActiveVBProject, VBProject).FileName)
+        accessApplication = GetObject(gobjVBE.ActiveVBProject.FileName)
     End Sub
     Public Function fnc_MakeDB() As Boolean
         '----------------------------------------------------------------------------------
@@ -953,7 +953,6 @@ L4:
 
         Dim procName As String = ""
         Dim valR As String = ""
-        Dim x As String = ""
         Dim codeMod As CodeModule = Nothing
         '  20090107 ergaenzt
         If gobjVBE.CodePanes.Count > 0 Then
@@ -972,10 +971,9 @@ L4:
             ' to find the enclosing procedure.
             cp.GetSelection(start, startCol, selEndLine, EndCol)
             valR = basVBE.GetCurrentProcs(start, procStart, EndLine, procName, codeMod)
-            x = basVBE.getCode(procStart, EndLine, codeMod, valR)
             ' These module fields are how the code and procedure name reach frmAddCodeContainer.
             ' They must be set before ShowDialog.
-            strFunction = x
+            strFunction = basVBE.getCode(procStart, EndLine, codeMod, valR)
             strFunctionName = procName
             iSelOption = OptionsAuswahl.OptionAllgemein
             Using f As New frmAddCodeContainer
@@ -1104,11 +1102,9 @@ L4:
     End Function
 
     Public Function getVBAHwnd() As IntPtr
-        Dim hWnd As IntPtr
         ' Looks up the main VBE window by class. Returns IntPtr.Zero when no editor window is
         ' open.
-        hWnd = FindWindow("wndclass_desked_gsk", vbNullString)
-        Return hWnd
+        Return FindWindow("wndclass_desked_gsk", vbNullString)
     End Function
 
     Private Declare Auto Function FindWindow Lib "user32" (ByVal lpClassName As String, _
@@ -1287,7 +1283,7 @@ L4:
             Try
                 ' Uses the name of the active VBA project, so the class goes into whichever
                 ' project is active in the editor.
-                activeProjekt = DirectCast(gobjVBE.ActiveVBProject, VBProject).Name.ToString
+                activeProjekt = gobjVBE.ActiveVBProject.Name
                 If basVBE.FindModulWE("clsFileDialog2010", activeProjekt) = False Then
                     basVBE.AddFunctionsWE("clsFileDialog2010", My.Resources.FileDialogWordExcel, _
                                         activeProjekt, False, False)
@@ -1343,7 +1339,7 @@ L4:
             End Try
         ElseIf Art = FontColorArt.WordExcel Then
             Try
-                activeProjekt = DirectCast(gobjVBE.ActiveVBProject, VBProject).Name.ToString
+                activeProjekt = gobjVBE.ActiveVBProject.Name
                 If basVBE.FindModulWE("clsFontColorDialog2010", activeProjekt) = False Then
                     basVBE.AddFunctionsWE("clsFontColorDialog2010", My.Resources.clsFontColorDialog2010WordExcel, _
                                         activeProjekt, False, False)
@@ -1393,7 +1389,7 @@ L4:
             End Try
 
         Else
-            activeProjekt = DirectCast(gobjVBE.ActiveVBProject, VBProject).Name
+            activeProjekt = gobjVBE.ActiveVBProject.Name
 
             Try
                 If basVBE.FindModulWE("basTaskDialog", activeProjekt) = False Then
@@ -1563,7 +1559,7 @@ L4:
             End Try
 
         Else
-            activeProjekt = DirectCast(gobjVBE.ActiveVBProject, VBProject).Name
+            activeProjekt = gobjVBE.ActiveVBProject.Name
 
             Try
                 If basVBE.FindModulWE("basSpecialFolder", activeProjekt) = False Then

@@ -18,7 +18,6 @@ Module basMRU
     Public Function ReadMRU(ByVal lngID As Integer) As String
         Dim VorhandenerPfad As String = "Software\\DORVAFEN\\DORVAFENTools2010\\MRU"
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim strInfoSpeicher As String = ""
         Dim strInfo As String
 
         objVorhandenerSchluessel = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(VorhandenerPfad, False)
@@ -29,8 +28,7 @@ Module basMRU
             strInfo = CType(objVorhandenerSchluessel.GetValue("List" + lngID.ToString, " "), String)
             objVorhandenerSchluessel.Close()
         End If
-        strInfoSpeicher = strInfo
-        ReadMRU = strInfoSpeicher
+        ReadMRU = strInfo
     End Function
     ''' <summary>
     ''' lngID is not range-checked. Slots outside 1 to 8 are written but never looked at by

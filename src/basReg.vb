@@ -39,7 +39,6 @@ Module basReg
     Public Function ReadMsgboxOptions(ByVal iVal As OptionsMsgbox) As String
         Dim VorhandenerPfad As String = "Software\\DORVAFEN\\GalriRia\\Options"
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim strInfoSpeicher As String = ""
         Dim strInfo As String, KeyName As String = ""
 
         Select Case iVal
@@ -55,8 +54,7 @@ Module basReg
             strInfo = CType(objVorhandenerSchluessel.GetValue(KeyName, " "), String)
             objVorhandenerSchluessel.Close()
         End If
-        strInfoSpeicher = strInfo
-        ReadMsgboxOptions = strInfoSpeicher
+        ReadMsgboxOptions = strInfo
     End Function
     ''' <summary>
     ''' Task dialog texts are kept in their own TaskDialog\Values key, apart from Options.
@@ -94,7 +92,6 @@ Module basReg
     Public Function ReadTaskDialogValues(ByVal iVal As TaskDialogValues) As String
         Dim VorhandenerPfad As String = "Software\\DORVAFEN\\GalriRia\\TaskDialog\\Values"
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim strInfoSpeicher As String = ""
         Dim strInfo As String, KeyName As String = ""
 
         Select Case iVal
@@ -112,8 +109,7 @@ Module basReg
             strInfo = CType(objVorhandenerSchluessel.GetValue(KeyName, " "), String)
             objVorhandenerSchluessel.Close()
         End If
-        strInfoSpeicher = strInfo
-        ReadTaskDialogValues = strInfoSpeicher
+        ReadTaskDialogValues = strInfo
     End Function
     ''' <summary>
     ''' Shares the Options key with the message box, recordset and domain options.
@@ -147,7 +143,6 @@ Module basReg
     Public Function ReadFunctionOptions(ByVal iVal As OptionsFunctions) As String
         Dim VorhandenerPfad As String = "Software\\DORVAFEN\\GalriRia\\Options"
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim strInfoSpeicher As String = ""
         Dim strInfo As String, KeyName As String = ""
 
         Select Case iVal
@@ -161,8 +156,7 @@ Module basReg
             strInfo = CType(objVorhandenerSchluessel.GetValue(KeyName, " "), String)
             objVorhandenerSchluessel.Close()
         End If
-        strInfoSpeicher = strInfo
-        ReadFunctionOptions = strInfoSpeicher
+        ReadFunctionOptions = strInfo
     End Function
     Public Sub SaveRecordsetOptions(ByVal strIn As String, ByVal iVal As OptionsRecordset)
         Dim BasisPfad As String = "Software\\DORVAFEN\\GalriRia\\Options"
@@ -194,7 +188,6 @@ Module basReg
     Public Function ReadRecordsetOptions(ByVal iVal As OptionsRecordset) As String
         Dim VorhandenerPfad As String = "Software\\DORVAFEN\\GalriRia\\Options"
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim strInfoSpeicher As String = ""
         Dim strInfo As String, KeyName As String = ""
 
         Select Case iVal
@@ -208,8 +201,7 @@ Module basReg
             strInfo = CType(objVorhandenerSchluessel.GetValue(KeyName, " "), String)
             objVorhandenerSchluessel.Close()
         End If
-        strInfoSpeicher = strInfo
-        ReadRecordsetOptions = strInfoSpeicher
+        ReadRecordsetOptions = strInfo
     End Function
     ''' <summary>
     ''' Returns the stored language code unchanged. When the key or value is missing or blank, it
@@ -291,7 +283,6 @@ Module basReg
     Public Function ReadDAOptions(ByVal iVal As OptionsDomainAssi) As String
         Dim VorhandenerPfad As String = "Software\\DORVAFEN\\GalriRia\\Options"
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim strInfoSpeicher As String = ""
         Dim strInfo As String, KeyName As String = ""
 
         Select Case iVal
@@ -306,8 +297,7 @@ Module basReg
             strInfo = CType(objVorhandenerSchluessel.GetValue(KeyName, " "), String)
             objVorhandenerSchluessel.Close()
         End If
-        strInfoSpeicher = strInfo
-        ReadDAOptions = strInfoSpeicher
+        ReadDAOptions = strInfo
     End Function
     ''' <summary>
     ''' Each Abschnitt gets its own subkey. For example, Abschnitt 3 writes under
@@ -347,7 +337,6 @@ Module basReg
     Public Function ReadCCOptions(ByVal iVal As OptionsCodeContainer, ByVal Abschnitt As Integer) As String
         Dim VorhandenerPfad As String = "Software\\DORVAFEN\\GalriRia\\Options\\CodeContainer\\" + Abschnitt.ToString
         Dim objVorhandenerSchluessel As Microsoft.Win32.RegistryKey
-        Dim strInfoSpeicher As String = ""
         Dim strInfo As String, KeyName As String = ""
 
         Select Case iVal
@@ -365,7 +354,6 @@ Module basReg
             strInfo = CType(objVorhandenerSchluessel.GetValue(KeyName, " "), String)
             objVorhandenerSchluessel.Close()
         End If
-        strInfoSpeicher = strInfo
-        ReadCCOptions = strInfoSpeicher
+        ReadCCOptions = strInfo
     End Function
 End Module

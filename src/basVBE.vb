@@ -116,13 +116,11 @@ Module basVBE
                             strProc As String) As String
         Dim bolFound As Boolean
         Dim i As Integer
-        Dim sOutput As String
         Dim sString As String
         Dim sCode As String
 
 
         'declaration
-        sOutput = ""
         sCode = ""
         sString = ""
         bolFound = False
@@ -149,9 +147,7 @@ Module basVBE
         Next i
 
         'output
-        sOutput = sCode
-
-        getCode = sOutput
+        getCode = sCode
 
     End Function
 
@@ -200,7 +196,6 @@ Module basVBE
         Dim enuI  As Long
         Dim objVBProject As Microsoft.Vbe.Interop.VBProject
         Dim strProject As String
-        Dim vbpTemp As Microsoft.Vbe.Interop.VBProject
 
         strProject = ""
 
@@ -215,13 +210,11 @@ Module basVBE
         Else
             For enuI = 1 To intI
                 objVBProject = accessApplication.VBE.VBProjects.Item(enuI)
-                vbpTemp = objVBProject
                 ' The project is matched by file path; if several match, the last one wins, and
                 ' with none the result is an empty string.
-                If vbpTemp.FileName = accessApplication.CurrentDb.Name Then
+                If objVBProject.FileName = accessApplication.CurrentDb.Name Then
                     strProject = objVBProject.Name
                 End If
-                vbpTemp = Nothing
             Next
         End If
 

@@ -9,10 +9,9 @@ Public Class frmAddCodeContainer
     Public bolLost As Boolean = False
     Private Sub SyntaxEdit1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SyntaxEdit1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            Dim strClipboardText As String = Clipboard.GetText()
             ' Runs on the right button press, before the context menu opens. Paste is offered only
             ' when the clipboard holds usable text.
-            If isTextOK(strClipboardText) = False Then
+            If isTextOK(Clipboard.GetText()) = False Then
                 PasteCodeFromClipboardToolStripMenuItem.Enabled = False
             Else
                 PasteCodeFromClipboardToolStripMenuItem.Enabled = True
@@ -38,8 +37,7 @@ Public Class frmAddCodeContainer
     End Sub
 
     Private Sub btnCodefromClipboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim strClipboardText As String = Clipboard.GetText()
-        SyntaxEdit1.Text = strClipboardText
+        SyntaxEdit1.Text = Clipboard.GetText()
     End Sub
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim strGroup As String = ""
@@ -291,7 +289,6 @@ Public Class frmAddCodeContainer
     End Sub
 
     Private Sub PasteCodeFromClipboardToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PasteCodeFromClipboardToolStripMenuItem.Click
-        Dim strClipboardText As String = Clipboard.GetText()
-        SyntaxEdit1.Text = strClipboardText
+        SyntaxEdit1.Text = Clipboard.GetText()
     End Sub
 End Class

@@ -333,7 +333,7 @@ Public Class frmAssiColorFont
                 ' The result group is shown only after OK. Cancelling hides any earlier result.
                 If dlgResult = DialogResult.OK Then
                     grpResult.Visible = True
-                    lblSelFont.Text = .Font.Name.ToString
+                    lblSelFont.Text = .Font.Name
                     lblSelFontSize.Text = .Font.Size.ToString
                     lblSelFont.Font = .Font
                     lblSelFontColor.BackColor = .Color

@@ -429,7 +429,6 @@ Public Class frmAssiDomaene
     End Function
     Public Function fnc_HoleQuerys() As Integer
         'hole alle Abfragen und propagiere sie in der Listbox
-        Dim tmpReturn As Integer = 0
         Dim i As Integer = 0
         Dim objQD As Object
         Dim C_MODULE As String = "fnc_HoleQuerys"
@@ -447,12 +446,10 @@ Public Class frmAssiDomaene
             End If
         Next
 
-        tmpReturn = i
-        Return tmpReturn
+        Return i
 
     End Function
     Public Function fnc_HoleTables() As Integer
-        Dim tmpReturn As Integer = 0
         Dim i As Integer = 0
         Dim objTD As Object
         Dim C_MODULE As String = "fnc_HoleTables"
@@ -473,8 +470,7 @@ Public Class frmAssiDomaene
             End If
         Next
 
-        tmpReturn = i
-        Return tmpReturn
+        Return i
     End Function
     Private Sub FillTablesSQL()
         lstTableQuery.Items.Clear()
@@ -526,8 +522,7 @@ Public Class frmAssiDomaene
         rst.Open(Cmd, CursorType:=ADODB.CursorTypeEnum.adOpenStatic, LockType:=ADODB.LockTypeEnum.adLockReadOnly)
         Try
             fld = rst.Fields(Field_Name)
-            Dim tmpTypeInQuelle As Integer = CInt(fld.Type)
-            Return tmpTypeInQuelle
+            Return CInt(fld.Type)
         Finally
             rst.Close()
         End Try
@@ -600,7 +595,6 @@ Public Class frmAssiDomaene
         ' 1) Get Options
         Call HoleOptionsValues()
 
-        Dim strMakroTexte As String
         Dim strCodewortFertig As String = ""
 
         ' 2) Ersetze
@@ -663,9 +657,8 @@ Public Class frmAssiDomaene
         End If
 
         ' 3) Write the text string "strCodewortFertig" to the code window
-        strMakroTexte = "' Created by DORVAFEN Tools 2010" & vbCrLf _
-                        & "var = " & strCodewortFertig
-        Return strMakroTexte
+        Return "' Created by DORVAFEN Tools 2010" & vbCrLf _
+               & "var = " & strCodewortFertig
     End Function
 
     Private Sub btnInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInfo.Click

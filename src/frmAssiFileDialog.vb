@@ -373,7 +373,7 @@ Public Class frmAssiFileDialog
                 .Filter = BuildFilter(1)
                 If .ShowDialog() = DialogResult.OK Then
                     ' With Multiselect on, FileName holds only the first selected file.
-                    strOpenFilename = .FileName.ToString()
+                    strOpenFilename = .FileName
                 End If
             End With
             objFileDialog.Dispose()
@@ -396,7 +396,7 @@ Public Class frmAssiFileDialog
                 .FileName = txtSaveFilename.Text
                 .InitialDirectory = txtSaveFolder.Text
                 If .ShowDialog() = DialogResult.OK Then
-                    strSaveFilename = .FileName.ToString()
+                    strSaveFilename = .FileName
                 End If
             End With
             objSaveFileDialog.Dispose()
@@ -420,7 +420,7 @@ Public Class frmAssiFileDialog
                     .ShowNewFolderButton = False
                 End If
                 .ShowDialog()
-                strFolder = .SelectedPath.ToString()
+                strFolder = .SelectedPath
             End With
             objFolderBrowserdialog.Dispose()
             If strFolder <> "" Then
@@ -438,7 +438,6 @@ Public Class frmAssiFileDialog
     ''' </summary>
     Public Function BuildFilter(ByVal iWas As Integer) As String
         Dim iCount As Integer
-        Dim sText As String = ""
         Dim sFilter As String = ""
 
         Select Case iWas
@@ -468,8 +467,7 @@ Public Class frmAssiFileDialog
         If Strings.Right(sFilter, 1) = "|" Then
             sFilter = Mid(sFilter, 1, Len(sFilter) - 1)
         End If
-        sText = sFilter
-        BuildFilter = sText
+        BuildFilter = sFilter
     End Function
 
     

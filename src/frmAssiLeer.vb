@@ -91,9 +91,7 @@ Public Class frmAssiLeer
     ''' btnInsert has DialogResult OK, so the form closes once this handler returns.
     ''' </summary>
     Private Sub btnInsert_Click(sender As System.Object, e As System.EventArgs) Handles btnInsert.Click
-        Dim sCode As String
-        sCode = "' Created by DORVAFEN Tools 2010" & vbCrLf
-        InsertLine(sCode)
+        InsertLine("' Created by DORVAFEN Tools 2010" & vbCrLf)
     End Sub
 
     Private Sub btnInfo_Click(sender As System.Object, e As System.EventArgs) Handles btnInfo.Click
@@ -115,9 +113,7 @@ Public Class frmAssiLeer
     ''' cmdCopy also has DialogResult OK, so the form closes after copying.
     ''' </summary>
     Private Sub cmdCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopy.Click
-        Dim sCode As String
-        sCode = "' Created by DORVAFEN Tools 2010" & vbCrLf
-        CopyCodeToClipBoard(sCode)
+        CopyCodeToClipBoard("' Created by DORVAFEN Tools 2010" & vbCrLf)
     End Sub
 
     Private Sub btnTest_Click(sender As System.Object, e As System.EventArgs) Handles btnTest.Click

@@ -182,7 +182,6 @@ Public Class frmAssiSPFolder
 
     Private Function getLocalSPPfad(ByVal iFolder As Integer) As String
         Dim bLoad As Boolean
-        Dim strPath As String = ""
         ' A 255-character buffer of spaces that the API fills in place.
         Dim strBuilder As String = Microsoft.VisualBasic.Space(255)
         bLoad = SHGetSpecialFolderPath(0, strBuilder, iFolder, False)
@@ -190,8 +189,7 @@ Public Class frmAssiSPFolder
         ' from the terminator on is cut off. If the buffer holds no Chr(0), InStr returns 0 and
         ' Left gets -1, which raises. The caller's Catch then hides the path fields.
         strBuilder = Microsoft.VisualBasic.Left(strBuilder, InStr(strBuilder, Chr(0)) - 1)
-        strPath = strBuilder
-        Return strPath
+        Return strBuilder
     End Function
 
     Private Sub GetPfad(Optional ByVal iWert As Integer = 0)
@@ -243,10 +241,7 @@ Public Class frmAssiSPFolder
     ''' Returns lowercase hex without a prefix, e.g. 26 gives "1a".
     ''' </summary>
     Private Function getHex(ByVal iInt As Integer) As String
-        Dim iNumber As Integer = iInt
-        Dim strBin As String = Convert.ToString(iNumber, 2)
-        Dim strHex As String = Convert.ToString(iNumber, 16)
-        Return strHex
+        Return Convert.ToString(iInt, 16)
     End Function
 
     ''' <summary>

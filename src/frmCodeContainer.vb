@@ -21,8 +21,7 @@ Public Class frmCodeContainer
     Private Sub SyntaxEdit1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SyntaxEdit1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             'Clipboard-Pasting-Context-Menü:
-            Dim clipTextVolatile As String = Clipboard.GetText()
-            If isTextOK(clipTextVolatile) = False Then
+            If isTextOK(Clipboard.GetText()) = False Then
                 Me.PasteCodeFromClipboardToolStripMenuItem.Enabled = False
             Else
                 Me.PasteCodeFromClipboardToolStripMenuItem.Enabled = True
@@ -53,8 +52,7 @@ Public Class frmCodeContainer
     ''' </summary>
     Private Sub ListCode_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListCode.MouseMove
         ' Get the index of the item the mouse is below.
-        Dim p As New Point(e.X, e.Y)
-        Dim i As Integer = Me.ListCode.IndexFromPoint(p)
+        Dim i As Integer = Me.ListCode.IndexFromPoint(e.Location)
         ' Assign the tooltip.
         With tp
             .InitialDelay = 500
@@ -63,8 +61,7 @@ Public Class frmCodeContainer
             .Active = True
         End With
         If (i <> -1) AndAlso (LastIndex <> i) Then
-            Dim out As String = ListCode.Items.Item(i).ToString()
-            tp.SetToolTip(Me.ListCode, out)
+            tp.SetToolTip(Me.ListCode, ListCode.Items.Item(i).ToString())
             LastIndex = i
         End If
     End Sub
@@ -89,8 +86,7 @@ Public Class frmCodeContainer
     ''' The clipboard text goes in unchecked, so a clipboard without text empties the editor.
     ''' </summary>
     Private Sub btnCodefromClipboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCodefromClipboard.Click
-        Dim clipText As String = Clipboard.GetText()
-        SyntaxEdit1.Text = clipText
+        SyntaxEdit1.Text = Clipboard.GetText()
 
     End Sub
 
@@ -823,7 +819,6 @@ Public Class frmCodeContainer
     End Sub
 
     Private Sub PasteCodeFromClipboardToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PasteCodeFromClipboardToolStripMenuItem.Click
-        Dim clipText As String = Clipboard.GetText()
-        SyntaxEdit1.Text = clipText
+        SyntaxEdit1.Text = Clipboard.GetText()
     End Sub
 End Class

@@ -513,9 +513,8 @@ Partial Public Class frmOptions
     ''' has no effect.
     ''' </summary>
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Dim temp As System.Diagnostics.Process
         Try
-            temp = System.Diagnostics.Process.Start(LinkLabel1.Text)
+            System.Diagnostics.Process.Start(LinkLabel1.Text)
         Catch ex As Exception
 
         End Try
@@ -525,9 +524,8 @@ Partial Public Class frmOptions
     ''' This works like LinkLabel1: the visible text is the target, and a failed start is ignored.
     ''' </summary>
     Private Sub LinkLabel2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        Dim temp As System.Diagnostics.Process
         Try
-            temp = System.Diagnostics.Process.Start(LinkLabel2.Text)
+            System.Diagnostics.Process.Start(LinkLabel2.Text)
         Catch ex As Exception
 
         End Try
@@ -539,7 +537,7 @@ Partial Public Class frmOptions
         ' opens the English one.
         If Strings.Left(My.Application.UICulture.IetfLanguageTag, 2) = "de" Then
             Try
-                Dim temp As System.Diagnostics.Process = System.Diagnostics.Process.Start("http://www.toolmaker.example/index.php?Produkte:DORVAFEN_Tools:Spende")
+                System.Diagnostics.Process.Start("http://www.toolmaker.example/index.php?Produkte:DORVAFEN_Tools:Spende")
             Catch ex As Exception
 
             End Try
@@ -547,7 +545,7 @@ Partial Public Class frmOptions
             Try
                 ' Any exception from Process.Start is ignored on both language branches, so the
                 ' click does nothing when no page can be opened.
-                Dim temp As System.Diagnostics.Process = System.Diagnostics.Process.Start("http://www.toolmaker.example/en/index.php?Products:DORVAFEN_Tools:Donate")
+                System.Diagnostics.Process.Start("http://www.toolmaker.example/en/index.php?Products:DORVAFEN_Tools:Donate")
             Catch ex As Exception
 
             End Try

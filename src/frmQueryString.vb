@@ -19,9 +19,7 @@ Public Class frmQueryString
         ' SetToolTip is only called when the pointer moves onto a different item.
         If LastIndex = i Then
         Else
-            Dim str As String
-            str = lstQueries.Items(i).ToString
-            tp.SetToolTip(lstQueries, str)
+            tp.SetToolTip(lstQueries, lstQueries.Items(i).ToString)
             LastIndex = i
         End If
     End Sub
@@ -208,7 +206,7 @@ Public Class frmQueryString
             strDim = "strSQL"
         End If
 
-        fnc_HoleSQLText(strQuery, IIf(Me.chkWithDim.Checked, True, False), strDim)
+        fnc_HoleSQLText(strQuery, Me.chkWithDim.Checked, strDim)
     End Sub
 
     Public Function fnc_Dlookup(ByVal strSuche As String, ByRef strGroup As String) As String

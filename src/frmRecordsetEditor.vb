@@ -75,7 +75,7 @@ Public Class frmRecordsetEditor
         With ofd
             .Filter = My.Resources.Texte.strFilterAccess
             .ShowDialog()
-            strPath = .FileName.ToString
+            strPath = .FileName
         End With
 
         ' FileName is empty after a cancelled dialog, which skips the update.
@@ -677,7 +677,6 @@ Public Class frmRecordsetEditor
     Public Function fnc_HoleQuerys() As Integer
 
         Dim zaehler As Integer = 0
-        Dim aryCounter As Integer = 0
         Dim QD As Object
         Dim strDB As String
         Dim stFunction As String = "fnc_HoleQuerys"
@@ -748,16 +747,13 @@ Public Class frmRecordsetEditor
 
             End Try
         End If
-        aryCounter = zaehler
-
-        Return aryCounter
+        Return zaehler
     End Function
 
 
     Public Function fnc_HoleTables() As Integer
 
         Dim zaehler As Integer = 0
-        Dim aryCounter As Integer = 0
         Dim TD As Object
         Dim strDB As String
         Dim stFunction As String = "fnc_HoleTables"
@@ -825,9 +821,7 @@ Public Class frmRecordsetEditor
 
             End Try
         End If
-        aryCounter = zaehler
-
-        Return aryCounter
+        Return zaehler
     End Function
 
     Private Sub FillTablesSQL()
@@ -876,7 +870,6 @@ Public Class frmRecordsetEditor
 
         Dim strArray(7) As String
         Dim strSortArray(7) As String
-        Dim strEingabe As String
 
         Dim i As Integer = 0
         Dim Zaehler2 As Integer
@@ -952,8 +945,7 @@ Public Class frmRecordsetEditor
                 SaveMRU(1, strSortArray(0))
 
                 For Zaehler2 = 2 To 8
-                    strEingabe = strSortArray(Zaehler2 - 1)
-                    SaveMRU(Zaehler2, strEingabe)
+                    SaveMRU(Zaehler2, strSortArray(Zaehler2 - 1))
                 Next
 
                 cboVorhanden.Items.Clear()
