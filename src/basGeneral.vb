@@ -690,7 +690,7 @@ L4:
 
         ' The undocked lookup runs first. The docked search over the editor's child windows runs
         ' only when that lookup gives a zero handle.
-        If AccWin1 <> 0 Then
+        If AccWin1 <> IntPtr.Zero Then
             AccWin = AccWin1
         Else
 
@@ -910,7 +910,7 @@ L4:
         'Prüft, ob das direktfenster undockt ist
         AccWin1 = CheckUnDocked()
 
-        If AccWin1 <> 0 Then
+        If AccWin1 <> IntPtr.Zero Then
             AccWin = AccWin1
         Else
 
@@ -1091,7 +1091,7 @@ L4:
         Try
             ' Replaces the two-character sequence backslash-n with CR+LF. For example,
             ' "Line1\nLine2" becomes two lines.
-            strValue = Replace(res, "\n", Chr(13) & Chr(10))
+            strValue = Replace(res, "\n", vbCrLf)
         Catch ex As Exception
         End Try
 
@@ -1167,7 +1167,7 @@ L4:
     Public Function getString(ByVal iAnzahl As Integer) As String
         Dim strValue As String = ""
         For i As Integer = 0 To iAnzahl - 1
-            strValue = strValue & Chr(&H0)
+            strValue = strValue & vbNullChar
         Next
         Return strValue
     End Function
@@ -1182,7 +1182,7 @@ L4:
         Dim vbaHwnd As IntPtr
         vbeHwnd = FindWindow(vbNullString, ImmediateCaption())
         If vbeHwnd <> IntPtr.Zero Then
-            vbaHwnd = FindWindowEx(vbeHwnd, 0, "VbaWindow", vbNullString)
+            vbaHwnd = FindWindowEx(vbeHwnd, IntPtr.Zero, "VbaWindow", vbNullString)
         End If
         Return vbaHwnd
     End Function
@@ -1194,7 +1194,7 @@ L4:
         For Each win In gobjVBE.ActiveVBProject.VBComponents.VBE.Windows
             ' Window type 5 is the Immediate window in the VBE window-type enumeration. Only the
             ' first match is used.
-            If win.Type = 5 Then
+            If win.Type = vbext_WindowType.vbext_wt_Immediate Then
                 sCaption = win.Caption
                 Exit For
             End If
@@ -1435,103 +1435,103 @@ L4:
         AllKeys(0).sKey = "A"
         ' iKeyVal holds Windows virtual-key codes. For letters and digits they equal the uppercase
         ' ASCII codes, for example A = 65 and 0 = 48.
-        AllKeys(0).iKeyVal = 65
+        AllKeys(0).iKeyVal = Keys.A
         AllKeys(1).sKey = "B"
-        AllKeys(1).iKeyVal = 66
+        AllKeys(1).iKeyVal = Keys.B
         AllKeys(2).sKey = "C"
-        AllKeys(2).iKeyVal = 67
+        AllKeys(2).iKeyVal = Keys.C
         AllKeys(3).sKey = "D"
-        AllKeys(3).iKeyVal = 68
+        AllKeys(3).iKeyVal = Keys.D
         'Add-In 1.7.2
         AllKeys(4).sKey = "E"
-        AllKeys(4).iKeyVal = 69
+        AllKeys(4).iKeyVal = Keys.E
         AllKeys(5).sKey = "F"
-        AllKeys(5).iKeyVal = 70
+        AllKeys(5).iKeyVal = Keys.F
         AllKeys(6).sKey = "G"
-        AllKeys(6).iKeyVal = 71
+        AllKeys(6).iKeyVal = Keys.G
         AllKeys(7).sKey = "H"
-        AllKeys(7).iKeyVal = 72
+        AllKeys(7).iKeyVal = Keys.H
         AllKeys(8).sKey = "I"
-        AllKeys(8).iKeyVal = 73
+        AllKeys(8).iKeyVal = Keys.I
         AllKeys(9).sKey = "J"
-        AllKeys(9).iKeyVal = 74
+        AllKeys(9).iKeyVal = Keys.J
         AllKeys(10).sKey = "K"
-        AllKeys(10).iKeyVal = 75
+        AllKeys(10).iKeyVal = Keys.K
         AllKeys(11).sKey = "L"
-        AllKeys(11).iKeyVal = 76
+        AllKeys(11).iKeyVal = Keys.L
         AllKeys(12).sKey = "M"
-        AllKeys(12).iKeyVal = 77
+        AllKeys(12).iKeyVal = Keys.M
         AllKeys(13).sKey = "N"
-        AllKeys(13).iKeyVal = 78
+        AllKeys(13).iKeyVal = Keys.N
         AllKeys(14).sKey = "O"
-        AllKeys(14).iKeyVal = 79
+        AllKeys(14).iKeyVal = Keys.O
         AllKeys(15).sKey = "P"
-        AllKeys(15).iKeyVal = 80
+        AllKeys(15).iKeyVal = Keys.P
         AllKeys(16).sKey = "Q"
-        AllKeys(16).iKeyVal = 81
+        AllKeys(16).iKeyVal = Keys.Q
         AllKeys(17).sKey = "R"
-        AllKeys(17).iKeyVal = 82
+        AllKeys(17).iKeyVal = Keys.R
         AllKeys(18).sKey = "S"
-        AllKeys(18).iKeyVal = 83
+        AllKeys(18).iKeyVal = Keys.S
         AllKeys(19).sKey = "T"
-        AllKeys(19).iKeyVal = 84
+        AllKeys(19).iKeyVal = Keys.T
         AllKeys(20).sKey = "U"
-        AllKeys(20).iKeyVal = 85
+        AllKeys(20).iKeyVal = Keys.U
         AllKeys(21).sKey = "V"
-        AllKeys(21).iKeyVal = 86
+        AllKeys(21).iKeyVal = Keys.V
         AllKeys(22).sKey = "W"
-        AllKeys(22).iKeyVal = 87
+        AllKeys(22).iKeyVal = Keys.W
         AllKeys(23).sKey = "X"
-        AllKeys(23).iKeyVal = 88
+        AllKeys(23).iKeyVal = Keys.X
         AllKeys(24).sKey = "Y"
-        AllKeys(24).iKeyVal = 89
+        AllKeys(24).iKeyVal = Keys.Y
         AllKeys(25).sKey = "Z"
-        AllKeys(25).iKeyVal = 90
+        AllKeys(25).iKeyVal = Keys.Z
         AllKeys(26).sKey = "0"
-        AllKeys(26).iKeyVal = 48
+        AllKeys(26).iKeyVal = Keys.D0
         AllKeys(27).sKey = "1"
-        AllKeys(27).iKeyVal = 49
+        AllKeys(27).iKeyVal = Keys.D1
         AllKeys(28).sKey = "2"
-        AllKeys(28).iKeyVal = 50
+        AllKeys(28).iKeyVal = Keys.D2
         AllKeys(29).sKey = "3"
-        AllKeys(29).iKeyVal = 51
+        AllKeys(29).iKeyVal = Keys.D3
         AllKeys(30).sKey = "4"
-        AllKeys(30).iKeyVal = 52
+        AllKeys(30).iKeyVal = Keys.D4
         AllKeys(31).sKey = "5"
-        AllKeys(31).iKeyVal = 53
+        AllKeys(31).iKeyVal = Keys.D5
         AllKeys(32).sKey = "6"
-        AllKeys(32).iKeyVal = 54
+        AllKeys(32).iKeyVal = Keys.D6
         AllKeys(33).sKey = "7"
-        AllKeys(33).iKeyVal = 55
+        AllKeys(33).iKeyVal = Keys.D7
         AllKeys(34).sKey = "8"
-        AllKeys(34).iKeyVal = 56
+        AllKeys(34).iKeyVal = Keys.D8
         AllKeys(35).sKey = "9"
-        AllKeys(35).iKeyVal = 57
+        AllKeys(35).iKeyVal = Keys.D9
         ' F1–F12 are virtual-key codes 112–123 (0x70–0x7B), one step per key.
         AllKeys(36).sKey = "F1"
-        AllKeys(36).iKeyVal = 112
+        AllKeys(36).iKeyVal = Keys.F1
         AllKeys(37).sKey = "F2"
-        AllKeys(37).iKeyVal = 113
+        AllKeys(37).iKeyVal = Keys.F2
         AllKeys(38).sKey = "F3"
-        AllKeys(38).iKeyVal = 114
+        AllKeys(38).iKeyVal = Keys.F3
         AllKeys(39).sKey = "F4"
-        AllKeys(39).iKeyVal = 115
+        AllKeys(39).iKeyVal = Keys.F4
         AllKeys(40).sKey = "F5"
-        AllKeys(40).iKeyVal = 116
+        AllKeys(40).iKeyVal = Keys.F5
         AllKeys(41).sKey = "F6"
-        AllKeys(41).iKeyVal = 117
+        AllKeys(41).iKeyVal = Keys.F6
         AllKeys(42).sKey = "F7"
-        AllKeys(42).iKeyVal = 118
+        AllKeys(42).iKeyVal = Keys.F7
         AllKeys(43).sKey = "F8"
-        AllKeys(43).iKeyVal = 119
+        AllKeys(43).iKeyVal = Keys.F8
         AllKeys(44).sKey = "F9"
-        AllKeys(44).iKeyVal = 120
+        AllKeys(44).iKeyVal = Keys.F9
         AllKeys(45).sKey = "F10"
-        AllKeys(45).iKeyVal = 121
+        AllKeys(45).iKeyVal = Keys.F10
         AllKeys(46).sKey = "F11"
-        AllKeys(46).iKeyVal = 122
+        AllKeys(46).iKeyVal = Keys.F11
         AllKeys(47).sKey = "F12"
-        AllKeys(47).iKeyVal = 123
+        AllKeys(47).iKeyVal = Keys.F12
 
 
     End Sub

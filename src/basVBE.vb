@@ -275,9 +275,9 @@ Err_GetProject:
         ' bolWAs = Vfalse bedeutet Vbext_ct_ClassMod
 
         If bolWas Then
-            intT = 1
+            intT = Microsoft.Vbe.Interop.vbext_ComponentType.vbext_ct_StdModule
         Else
-            intT = 2
+            intT = Microsoft.Vbe.Interop.vbext_ComponentType.vbext_ct_ClassModule
         End If
 
         'get project
@@ -320,9 +320,9 @@ Err_GetProject:
         ' bolWAs = Vfalse bedeutet Vbext_ct_ClassMod
 
         If bolWas Then
-            intT = 1
+            intT = Microsoft.Vbe.Interop.vbext_ComponentType.vbext_ct_StdModule
         Else
-            intT = 2
+            intT = Microsoft.Vbe.Interop.vbext_ComponentType.vbext_ct_ClassModule
         End If
 
         'get project

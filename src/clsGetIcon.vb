@@ -64,9 +64,8 @@ Public Class clsGetIcon
             Call SHGetSpecialFolderLocation(0, intWert, intPidl)
             Dim sfi As New SHFILEINFO
             Dim cbFileInfo As Integer = Runtime.InteropServices.Marshal.SizeOf(sfi)
-            ' This is SHGFI_ICON Or SHGFI_DISPLAYNAME Or SHGFI_PIDL = &H308: icon plus name, with
-            ' the first argument treated as an item ID list.
-            Dim flagsInfo As Integer = &H100 Or &H200 Or &H8
+            ' Icon plus name, with the first argument treated as an item ID list.
+            Dim flagsInfo As Integer = SHGFI_ICON Or SHGFI_DISPLAYNAME Or SHGFI_PIDL
             If SHGetFileInfoPidl(intPidl, 0, sfi, Runtime.InteropServices.Marshal.SizeOf(sfi), flagsInfo) Then
                 ' Proper case is applied before the text is cut at the first null, e.g. "my
                 ' documents" becomes "My Documents".

@@ -114,7 +114,7 @@ Public Class frmAddCodeContainer
         strMyCode = ""
         strMyGroup = ""
         ' Type 4 opens a read-only snapshot, which is enough for lookups.
-        strMyREC = strMyDB.OpenRecordset(strMySQL, 4)
+        strMyREC = strMyDB.OpenRecordset(strMySQL, Microsoft.Office.Interop.Access.Dao.RecordsetTypeEnum.dbOpenSnapshot)
         With strMyREC
             Do While strMyREC.EOF = False
                 strMyCode = "" & strMyREC.Fields("memCode").Value
@@ -170,7 +170,7 @@ Public Class frmAddCodeContainer
             strMySQL += "FROM tbl_UserCode "
             strMySQL &= "WHERE strDescription = ('" & Replace(strSuche, "'", "''") & "') "
             ' Type 2 opens an updatable dynaset. Only the first matching row is edited.
-            strMyREC = strMyDB.OpenRecordset(strMySQL, 2)
+            strMyREC = strMyDB.OpenRecordset(strMySQL, Microsoft.Office.Interop.Access.Dao.RecordsetTypeEnum.dbOpenDynaset)
             With strMyREC
                 .Edit()
                 .Fields("memCode").Value = memCode
@@ -183,7 +183,7 @@ Public Class frmAddCodeContainer
         ElseIf byteUpdate = 2 Then
             strMySQL = "SELECT * "
             strMySQL += "FROM tbl_UserCode "
-            strMyREC = strMyDB.OpenRecordset(strMySQL, 2)
+            strMyREC = strMyDB.OpenRecordset(strMySQL, Microsoft.Office.Interop.Access.Dao.RecordsetTypeEnum.dbOpenDynaset)
             With strMyREC
                 .AddNew()
                 .Fields("strDescription").Value = strSuche
@@ -196,7 +196,7 @@ Public Class frmAddCodeContainer
             strMySQL = "SELECT * "
             strMySQL += "FROM tbl_UserCode "
             strMySQL &= "WHERE strDescription = ('" & Replace(strSuche, "'", "''") & "') "
-            strMyREC = strMyDB.OpenRecordset(strMySQL, 2)
+            strMyREC = strMyDB.OpenRecordset(strMySQL, Microsoft.Office.Interop.Access.Dao.RecordsetTypeEnum.dbOpenDynaset)
             With strMyREC
                 ' Removes only the current record, which is the first match.
                 .Delete()
@@ -245,7 +245,7 @@ Public Class frmAddCodeContainer
         CodeGroups1(0) = New MTGCComboBoxItem(My.Resources.Texte.AssiCodeContainer_cbo01, "0", "", "")
         strMyWS = strMyENG.Workspaces(0)
         strMyDB = strMyWS.OpenDatabase(strMyDatabase, False, False)
-        strMyREC = strMyDB.OpenRecordset(strMySQL, 4)
+        strMyREC = strMyDB.OpenRecordset(strMySQL, Microsoft.Office.Interop.Access.Dao.RecordsetTypeEnum.dbOpenSnapshot)
         With strMyREC
             Do While strMyREC.EOF = False
                 strMyCode = "" & strMyREC.Fields("strGroup").Value

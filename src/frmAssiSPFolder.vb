@@ -184,7 +184,7 @@ Public Class frmAssiSPFolder
         Dim bLoad As Boolean
         ' A 255-character buffer of spaces that the API fills in place.
         Dim strBuilder As String = Microsoft.VisualBasic.Space(255)
-        bLoad = SHGetSpecialFolderPath(0, strBuilder, iFolder, False)
+        bLoad = SHGetSpecialFolderPath(IntPtr.Zero, strBuilder, iFolder, False)
         ' The API writes a Chr(0)-terminated path into the space-filled buffer, and everything
         ' from the terminator on is cut off. If the buffer holds no Chr(0), InStr returns 0 and
         ' Left gets -1, which raises. The caller's Catch then hides the path fields.

@@ -60,7 +60,7 @@ Public Class frmCodeContainer
             .AutoPopDelay = 5000
             .Active = True
         End With
-        If (i <> -1) AndAlso (LastIndex <> i) Then
+        If (i <> ListBox.NoMatches) AndAlso (LastIndex <> i) Then
             tp.SetToolTip(Me.ListCode, ListCode.Items.Item(i).ToString())
             LastIndex = i
         End If

@@ -142,30 +142,30 @@ Public Class frmMsgBoxAssi
         If opOK.Checked = True Then
             ' These button, icon, default and modal values use separate bits, so adding them gives
             ' the same result as Or, for example 4 + 32 + 256 = 292.
-            iButtons = 0
+            iButtons = MsgBoxStyle.OkOnly
         ElseIf opOKCancel.Checked = True Then
-            iButtons = 1
+            iButtons = MsgBoxStyle.OkCancel
         ElseIf opAbortRentryIgnore.Checked = True Then
-            iButtons = 2
+            iButtons = MsgBoxStyle.AbortRetryIgnore
         ElseIf opYesNoCancel.Checked = True Then
-            iButtons = 3
+            iButtons = MsgBoxStyle.YesNoCancel
         ElseIf opYesNo.Checked = True Then
-            iButtons = 4
+            iButtons = MsgBoxStyle.YesNo
         ElseIf opRentryCancel.Checked = True Then
-            iButtons = 5
+            iButtons = MsgBoxStyle.RetryCancel
         End If
         'Image festlegen
         If Me.opWithout.Checked = True Then iSymbols = 0
-        If Me.opCritical.Checked = True Then iSymbols = 16
-        If Me.opQuestion.Checked = True Then iSymbols = 32
-        If Me.opExclamation.Checked = True Then iSymbols = 48
-        If Me.opInformation.Checked = True Then iSymbols = 64
+        If Me.opCritical.Checked = True Then iSymbols = MsgBoxStyle.Critical
+        If Me.opQuestion.Checked = True Then iSymbols = MsgBoxStyle.Question
+        If Me.opExclamation.Checked = True Then iSymbols = MsgBoxStyle.Exclamation
+        If Me.opInformation.Checked = True Then iSymbols = MsgBoxStyle.Information
         'default buttons festlegen
-        If Me.opDefault1.Checked = True Then iDefaultButtons = 0
-        If Me.opDefault2.Checked = True Then iDefaultButtons = 256
-        If Me.opDefault3.Checked = True Then iDefaultButtons = 512
+        If Me.opDefault1.Checked = True Then iDefaultButtons = MsgBoxStyle.DefaultButton1
+        If Me.opDefault2.Checked = True Then iDefaultButtons = MsgBoxStyle.DefaultButton2
+        If Me.opDefault3.Checked = True Then iDefaultButtons = MsgBoxStyle.DefaultButton3
         'SystemModal festlegen
-        If Me.chkSystemModal.Checked = True Then iSystemModal = 4096
+        If Me.chkSystemModal.Checked = True Then iSystemModal = MsgBoxStyle.SystemModal
 
         ' Titelvariablen bestimmen
         If publicByteVariable = 0 Then
@@ -299,27 +299,27 @@ Public Class frmMsgBoxAssi
         'buttonwerte festlegen
         If Me.opOK.Checked = True Then
             strErgebnis = "vbOKOnly"
-            ergebniswert = 0
+            ergebniswert = MsgBoxStyle.OkOnly
         End If
         If Me.opOKCancel.Checked = True Then
             strErgebnis = "vbOKCancel"
-            ergebniswert = 1
+            ergebniswert = MsgBoxStyle.OkCancel
         End If
         If Me.opAbortRentryIgnore.Checked = True Then
             strErgebnis = "vbAbortRetryIgnore"
-            ergebniswert = 2
+            ergebniswert = MsgBoxStyle.AbortRetryIgnore
         End If
         If Me.opYesNoCancel.Checked = True Then
             strErgebnis = "vbYesNoCancel "
-            ergebniswert = 3
+            ergebniswert = MsgBoxStyle.YesNoCancel
         End If
         If Me.opYesNo.Checked = True Then
             strErgebnis = "vbYesNo"
-            ergebniswert = 4
+            ergebniswert = MsgBoxStyle.YesNo
         End If
         If Me.opRentryCancel.Checked = True Then
             strErgebnis = "vbRetryCancel"
-            ergebniswert = 5
+            ergebniswert = MsgBoxStyle.RetryCancel
         End If
         'Image festlegen
         If Me.opWithout.Checked = True Then
@@ -330,38 +330,38 @@ Public Class frmMsgBoxAssi
         End If
         If Me.opCritical.Checked = True Then
             msgsymbols = "vbCritical"
-            lngsymbols = 16
+            lngsymbols = MsgBoxStyle.Critical
         End If
         If Me.opQuestion.Checked = True Then
             msgsymbols = "vbQuestion"
-            lngsymbols = 32
+            lngsymbols = MsgBoxStyle.Question
         End If
         If Me.opExclamation.Checked = True Then
             msgsymbols = "vbExclamation"
-            lngsymbols = 48
+            lngsymbols = MsgBoxStyle.Exclamation
         End If
         If Me.opInformation.Checked = True Then
             msgsymbols = "vbInformation"
-            lngsymbols = 64
+            lngsymbols = MsgBoxStyle.Information
         End If
         'default buttons festlegen
         If Me.opDefault1.Checked = True Then
             ' Default button 1 is emitted as nothing, since its value is 0.
             lngdefaultButtons = ""
-            lngdefaultButtons2 = 0
+            lngdefaultButtons2 = MsgBoxStyle.DefaultButton1
         End If
         If Me.opDefault2.Checked = True Then
             lngdefaultButtons = "vbDefaultButton2"
-            lngdefaultButtons2 = 256
+            lngdefaultButtons2 = MsgBoxStyle.DefaultButton2
         End If
         If Me.opDefault3.Checked = True Then
             lngdefaultButtons = "vbDefaultButton3"
-            lngdefaultButtons2 = 512
+            lngdefaultButtons2 = MsgBoxStyle.DefaultButton3
         End If
         'SystemModal festlegen
         If Me.chkSystemModal.Checked = True Then
             syssystemModal = "vbSystemModal"
-            lngSystemModal = 4096
+            lngSystemModal = MsgBoxStyle.SystemModal
         End If
 
         ' strButtons zusammensetzen

@@ -13,7 +13,7 @@ Public Class frmQueryString
             .AutoPopDelay = 5000
             .Active = True
         End With
-        If i = -1 Then
+        If i = ListBox.NoMatches Then
             Exit Sub
         End If
         ' SetToolTip is only called when the pointer moves onto a different item.
