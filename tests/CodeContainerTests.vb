@@ -1,4 +1,4 @@
-' Jobs 1, 11, 12 and 13: the code-container database made at load, the code container, adding the
+' The code-container database made at load, the code container, adding the
 ' procedure at the cursor, and the lookup and insert of a hotkey. Each test keeps its snippets in a
 ' database of its own, made by the load's own step.
 Imports Microsoft.Vbe.Interop

@@ -1,4 +1,4 @@
-' Job 9: the font/colour dialog assistant in Excel copies and inserts the font-dialog code, and
+' The font/colour dialog assistant in Excel copies and inserts the font-dialog code, and
 ' inserts the class clsFontColorDialog2010.
 Public Class ColorFontAssiTests
     <Fact>

@@ -1,4 +1,4 @@
-' Job 6: the domain function assistant in Access builds DSum with two criteria over the Orders
+' The domain function assistant in Access builds DSum with two criteria over the Orders
 ' table, Test shows the sum of the matching rows, Copy and Insert give the same code with the TB
 ' replacement module; the JP replacement renames DSum; a criterion that cannot be built is reported
 ' on its page; Test of DMax over a date field shows a date.

@@ -1,4 +1,4 @@
-' Job 8: the file/folder dialog assistant in Excel inserts the open-file code and the class clsFileDialog2010.
+' The file/folder dialog assistant in Excel inserts the open-file code and the class clsFileDialog2010.
 Public Class FileDialogAssiTests
     <Fact>
     Public Sub InsertPutsOpenDialogCodeAndClass()

@@ -1,4 +1,4 @@
-' Job 4: the procedure assistant from the menu appends a Function with its return type and error handler.
+' The procedure assistant from the menu appends a Function with its return type and error handler.
 Public Class FunctionEditorTests
     Private Const Options As String = "Software\\DORVAFEN\\GalriRia\\Options"
 

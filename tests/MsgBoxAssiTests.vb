@@ -1,4 +1,4 @@
-' Job 2: the MsgBox assistant from the menu inserts the Select Case form for the chosen buttons.
+' The MsgBox assistant from the menu inserts the Select Case form for the chosen buttons.
 Public Class MsgBoxAssiTests
     Private Const Options As String = "Software\\DORVAFEN\\GalriRia\\Options"
 

@@ -1,4 +1,4 @@
-' Job 14: the options dialog from the toolbar saves on OK, not on Cancel, and the assistants read it;
+' The options dialog from the toolbar saves on OK, not on Cancel, and the assistants read it;
 ' the hotkey page lists each key once however often it is shown.
 Public Class OptionsTests
     Private Const Options As String = "Software\\DORVAFEN\\GalriRia\\Options"

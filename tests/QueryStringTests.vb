@@ -1,4 +1,4 @@
-' Job 5: the query string builder in Access lists the saved queries and inserts the chosen one's SQL
+' The query string builder in Access lists the saved queries and inserts the chosen one's SQL
 ' as VBA string lines.
 Public Class QueryStringTests
     <Fact>

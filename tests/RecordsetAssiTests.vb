@@ -1,4 +1,4 @@
-' Job 7: the recordset assistant in Access builds the DAO and the ADO loop with the real field names
+' The recordset assistant in Access builds the DAO and the ADO loop with the real field names
 ' of a table of the current database and of a table of an external file from the recent-files list;
 ' leaving SQL mode without a table or query builds no code.
 Public Class RecordsetAssiTests

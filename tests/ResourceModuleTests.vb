@@ -1,4 +1,4 @@
-' Job 10 (and the other module inserts): the add-in puts a resource module into the active VBA project once.
+' The add-in puts the resource module basSpecialFolder into the active VBA project once, with its text.
 Public Class ResourceModuleTests
     <Fact>
     Public Sub SpecialFolderModuleIsInsertedOnceWithTheResourceText()

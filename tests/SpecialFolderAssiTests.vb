@@ -1,4 +1,4 @@
-' Job 10: the special folder assistant in Excel inserts GetSpecialFolder(...) and the module basSpecialFolder.
+' The special folder assistant in Excel inserts GetSpecialFolder(...) and the module basSpecialFolder.
 Public Class SpecialFolderAssiTests
     <Fact>
     Public Sub InsertPutsGetSpecialFolderAndModule()

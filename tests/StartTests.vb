@@ -1,4 +1,4 @@
-' Jobs 1 and 15: the add-in's toolbar and menu in the Access, Excel and Word editor, in English and
+' The add-in's toolbar and menu in the Access, Excel and Word editor, in English and
 ' German, released on shutdown.
 Public Class StartTests
     Private ReadOnly AccessItems As String() = {"Code Container", "Add to Code Container", "MsgBox Assistant", "Query String Builder",

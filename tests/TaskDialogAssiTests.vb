@@ -1,4 +1,4 @@
-' Job 3: the TaskDialog assistant in Access inserts the TaskDialog call with a Select Case on the
+' The TaskDialog assistant in Access inserts the TaskDialog call with a Select Case on the
 ' result (the title typed, then from the options' global variable), and the module basTaskDialog once.
 Public Class TaskDialogAssiTests
     Private Const Options As String = "Software\\DORVAFEN\\GalriRia\\Options"
