@@ -969,7 +969,7 @@ Public Class frmRecordsetEditor
     End Sub 'AddMRU
 
 
-    Sub DeleteMRU(ByVal strNewFile As String)
+    Sub DeleteMRU(ByVal strOldFile As String)
         Dim aryUnsorted() As MTGCComboBoxItem = Nothing
         Dim zaehler As Integer = 0
 
@@ -979,7 +979,7 @@ Public Class frmRecordsetEditor
         Dim i As Integer = 0
         Dim Zaehler2 As Integer
 
-        Dim io As Integer = CheckMRU(strNewFile)
+        Dim io As Integer = CheckMRU(strOldFile)
 
         '' Datei ist noch nicht erfasst
         If io = 0 Then
@@ -989,7 +989,7 @@ Public Class frmRecordsetEditor
             '' Datei schon in der Liste!
 
             For i = 0 To 7
-                If ReadMRU(i + 1) = strNewFile Then
+                If ReadMRU(i + 1) = strOldFile Then
                     strArray(i) = ""
                 Else
                     strArray(i) = ReadMRU(i + 1)
