@@ -66,7 +66,7 @@ Public Class clsGetIcon
             Dim cbFileInfo As Integer = Runtime.InteropServices.Marshal.SizeOf(sfi)
             ' Icon plus name, with the first argument treated as an item ID list.
             Dim flagsInfo As Integer = SHGFI_ICON Or SHGFI_DISPLAYNAME Or SHGFI_PIDL
-            If SHGetFileInfoPidl(intPidl, 0, sfi, Runtime.InteropServices.Marshal.SizeOf(sfi), flagsInfo) Then
+            If SHGetFileInfoPidl(intPidl, 0, sfi, cbFileInfo, flagsInfo) Then
                 ' Proper case is applied before the text is cut at the first null, e.g. "my
                 ' documents" becomes "My Documents".
                 strWas = GetStrFromBufferA(StrConv(sfi.szDisplayName, vbProperCase))
